@@ -1,0 +1,53 @@
+Partial Class frmSaisieActe
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuOutilsAM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuOutilsAMF As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuOutilsAD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuOutilsAMH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AproposToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuAProposDeSaisieActe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents MenuOutilsDuplication As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuAproposConfig As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuOutilsPhoto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnNotaire1 As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuOutilsCNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuOutilsANo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnNotaire2 As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuAProposWWW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnContratMariage As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnNotaire0 As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuOutilsCCA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuOutilsACA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents MenuFichierImportExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFichierGedcom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFichierNimegue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicGedcomExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuOutilsCalculatrice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuAproposAide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuAproposBullesAide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents btnRecensement As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuOutilsCRe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuOutilsFormatCourt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFichierSaisieacte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAExportNaissance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAExportMariage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAExportDeces As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAImportNaissance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAImportMariage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAImportDeces As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAExportContratMariage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAExportActePartage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAExportControleActe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuFicSAExportRecensement As System.Windows.Forms.ToolStripMenuItem
+End Class
