@@ -381,7 +381,7 @@ Partial Public Class frmZALVITRA
             Table1.SetWidths(Largeur)
             Table1.SpacingBefore = 20
             cell = New PdfPCell(New Phrase("Header spanning 3 columns"))
-            Police = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 8, iTextSharp.text.Font.ITALIC, BaseColor.GREEN)
+            Police = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 8, iTextSharp.text.Font.ITALIC, BaseColor.GREEN)
             Ligne = New Phrase("police", Police)
             cell.Phrase = Ligne
             cell.Colspan = 4
@@ -407,7 +407,7 @@ Partial Public Class frmZALVITRA
             Table1.DefaultCell.Colspan = 1
             Table1.DefaultCell.Border = 0
             Table1.DefaultCell.Phrase = Ligne
-            Ligne = New Phrase("Hello", New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
+            Ligne = New Phrase("Hello", New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
             Table1.AddCell(Ligne)
             Table1.AddCell("salut")
             Table1.AddCell("hola")
@@ -528,7 +528,7 @@ Partial Public Class frmZALVITRA
 
             Table1.DefaultCell.Colspan = 1
             Table1.DefaultCell.Border = 0
-            Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+            Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
 
 
             Select Case tri
@@ -598,7 +598,7 @@ Partial Public Class frmZALVITRA
         Doc.Add(New Paragraph(9, "  ", Font_Normal))
         Doc.Add(New Paragraph(9, "  ", Font_Normal))
 
-        Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+        Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
         ChaineZALVITRA = "Ce document comporte " & compt.ToString & " actes."
 
         Ligne = New Paragraph(ChaineZALVITRA, Font10)
@@ -608,7 +608,7 @@ Partial Public Class frmZALVITRA
         Doc.Add(New Paragraph(9, "  ", Font_Normal))
         Doc.Add(New Paragraph(9, "  ", Font_Normal))
 
-        Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, BaseColor.RED)
+        Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, BaseColor.RED)
         ChaineZALVITRA = "Les données présentes sur ce site sont le fruit du travail de nombreux bénévoles."
         Ligne = New Paragraph(ChaineZALVITRA, Font10)
         Ligne.Alignment = Element.ALIGN_CENTER
@@ -708,7 +708,7 @@ Partial Public Class frmZALVITRA
 
             Dim Font10 As iTextSharp.text.Font
             Font10 = Nothing
-            Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+            Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
             ChaineZALVITRA = "Ce document comporte " & CompteurFiche.ToString & " actes."
 
             p = New Paragraph(ChaineZALVITRA, Font10)
@@ -717,7 +717,7 @@ Partial Public Class frmZALVITRA
             doc.Add(New Paragraph(9, "  ", Font_Normal))
             doc.Add(New Paragraph(9, "  ", Font_Normal))
 
-            Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, BaseColor.RED)
+            Font10 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, BaseColor.RED)
             ChaineZALVITRA = "Les données présentes sur ce site sont le fruit du travail de nombreux bénévoles."
             p = New Paragraph(ChaineZALVITRA, Font10)
             p.Alignment = Element.ALIGN_CENTER

@@ -147,7 +147,7 @@ Partial Public Class frmZALVITRA
             doc_pdf.Add(New Paragraph(9.0F, " ", Font_Normal))
             doc_pdf.Add(New Paragraph(9.0F, " ", Font_Normal))
             Dim fRouge10B1 As iTextSharp.text.Font = Nothing
-            fRouge10B1 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 10, iTextSharp.text.Font.BOLD, BaseColor.RED)
+            fRouge10B1 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 10, iTextSharp.text.Font.BOLD, BaseColor.RED)
             ChaineZALVITRA = "Les données présentes sur ce site sont le fruit du travail de nombreux bénévoles."
             para = New Paragraph(ChaineZALVITRA, fRouge10B1)
             para.Alignment = Element.ALIGN_CENTER

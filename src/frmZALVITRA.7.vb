@@ -17,7 +17,7 @@ Partial Public Class frmZALVITRA
 
         CreeDocumentPdf_new = True                  ' Tout fonctionne bien
 
-        Doc.Add(New iTextSharp.text.Chunk("chunk chunk COURIER", New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.COURIER, 15, iTextSharp.text.Font.UNDERLINE, iTextSharp.text.BaseColor.ORANGE)))
+        Doc.Add(New iTextSharp.text.Chunk("chunk chunk COURIER", New iTextSharp.text.Font(iTextSharp.text.Font.COURIER, 15, iTextSharp.text.Font.UNDERLINE, iTextSharp.text.BaseColor.ORANGE)))
         Doc.Add(New iTextSharp.text.Phrase("Phrase phrase", 0))
 
         Dim margeGauche As Single = 10

@@ -289,4 +289,26 @@ Module modDefinition
     Public TypePublication As String = Nothing
 
 
+    ' Codes de TypeFicheEnCours : négatif pendant la saisie d'une nouvelle fiche, positif pour une fiche existante
+    Public Enum TypeActe
+        UneFicheDecesTelle = -3
+        FicheDeces = 3
+        UneFicheNotaireTelle = -7
+        FicheNotaire3 = 7
+    End Enum
+
+    ' Types de fichiers Nimègue importés
+    Public Enum TypeFiche
+        NAISSANCE = 1
+        MARIAGE = 2
+        DECES = 3
+    End Enum
+
+    ' Numéro du dictionnaire utilisé par la saisie semi-automatique : 0 général, 1 prénoms, 2 patronymes
+    Public Enum choixMiseMajuscule
+        pasMajuscule = 0
+        Majuscule = 1
+        MajusculeMin = 2
+    End Enum
+
 End Module

@@ -9,8 +9,6 @@ Partial Module modOutils
     ''' <summary>
     ''' The outer index is 0 for the general dictionary, 1 for first names and 2 for surnames.
     ''' </summary>
-    Private sDico()() As String  ' tableaux des dictionnaires
-    Private iDico()() As Integer    ' index pour le rangement alphabétique
 
     ''' <summary>
     ''' Returns -1 when the choice is cancelled, the file is missing or the conversion is refused. A

@@ -1,8 +1,6 @@
 Partial Module modOutils
 
     'Dictionnaires
-    Private sDico()() As String 'Tableau de mots
-    Private iDico()() As Integer 'Nombre de caractères à prendre en compte pour éviter ambiguïté
     'Processus de saisie semi-automatique par dictionnaire
     ''' <param name="indice1">Valeur = 0 pour dicogene, 1 pour dicoprenom, 2 pour diconom</param>
     ''' <param name="indice2">nbdicogene ou dicoprenom ou diconom</param>
