@@ -12,6 +12,8 @@ Partial Class frmRecensement
     Friend WithEvents btnReValiderFiche As System.Windows.Forms.Button
     Friend WithEvents chkReSouvenir As System.Windows.Forms.CheckBox
     Friend WithEvents lblReNbFiche As System.Windows.Forms.Label
+    Friend WithEvents lblReCommune As System.Windows.Forms.Label
+    Friend WithEvents lblReNomFichier As System.Windows.Forms.Label
     Friend WithEvents lstReNumeroFiche As System.Windows.Forms.NumericUpDown
     Friend WithEvents txtReAnnee As System.Windows.Forms.TextBox
     Friend WithEvents txtReCheminPhoto As System.Windows.Forms.TextBox
@@ -34,6 +36,8 @@ Partial Class frmRecensement
         Me.btnReValiderFiche = New System.Windows.Forms.Button()
         Me.chkReSouvenir = New System.Windows.Forms.CheckBox()
         Me.lblReNbFiche = New System.Windows.Forms.Label()
+        Me.lblReCommune = New System.Windows.Forms.Label()
+        Me.lblReNomFichier = New System.Windows.Forms.Label()
         Me.lstReNumeroFiche = New System.Windows.Forms.NumericUpDown()
         Me.txtReAnnee = New System.Windows.Forms.TextBox()
         Me.txtReCheminPhoto = New System.Windows.Forms.TextBox()
