@@ -39,7 +39,9 @@ Partial Public Class frmSaisieActe
             ' A drop while a file is already open is refused with a message rather than replacing
             ' the open file.
             If Not BoolFichierOuvert Then
-                ChargerFichier(NomFichierUtilise, ToutesLesFiches, NbFiche, FicheEntete)
+                ReDim ToutesLesFiches(0)
+                NbFiche = -1
+                ChoixFichierDepouillement(NomFichierUtilise, ToutesLesFiches, NbFiche, FicheEntete)
                 Return
             End If
 

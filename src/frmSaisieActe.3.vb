@@ -10,7 +10,7 @@ Partial Public Class frmSaisieActe
     ''' Both recent-file handlers are the same apart from the menu item whose text supplies the file
     ''' name.
     ''' </summary>
-    Private Sub MenuFichierRecent3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuFichierRecent3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuFichierRecent3.Click
         ' Resets to the empty state: a one-slot array and NbFiche at -1. The chosen file is then
         ' loaded into this state rather than added to records already held.
         ReDim ToutesLesFiches(0)
@@ -19,7 +19,7 @@ Partial Public Class frmSaisieActe
         modOutils.ChoixFichierDepouillement(NomFichierUtilise, ToutesLesFiches, NbFiche, FicheEntete)
     End Sub
 
-    Private Sub MenuFichierRecent4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuFichierRecent4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuFichierRecent4.Click
         ReDim ToutesLesFiches(0)
         NbFiche = -1
         NomFichierUtilise = MenuFichierRecent4.Text
@@ -105,7 +105,7 @@ Partial Public Class frmSaisieActe
     Private Sub MenuOutilsCalendrier_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         frmCalendrier.Visible = True
     End Sub
-    Private Sub MenuOutilsInsee_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsInsee_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsInsee.Click
         modOutils.ChargerFichierInsee()
         frmInsee.Visible = True
     End Sub
