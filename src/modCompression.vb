@@ -40,6 +40,7 @@ Module modCompression
                 toutes_les_fiches(i) = String.Join(CStr(vbTab), sfiche)
                 fcomp.WriteLine(toutes_les_fiches(i))
             Next i
+            fi.Refresh() ' le fichier vient d'être créé : son état lu par fi.Exists est périmé
             fi.Attributes = IO.FileAttributes.ReadOnly
         Catch ex As Exception
             Chaine = "Problème lors de la création et de l'écriture du fichier compressé" & vbNewLine
