@@ -102,7 +102,7 @@ Partial Public Class frmSaisieActe
     Private Sub MenuOutilsTriChrono_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsTriChrono.Click
         modOutils.TriChronologique()
     End Sub
-    Private Sub MenuOutilsCalendrier_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsCalendrier_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsCalendrier.Click
         frmCalendrier.Visible = True
     End Sub
     Private Sub MenuOutilsInsee_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -113,13 +113,13 @@ Partial Public Class frmSaisieActe
     ''' All three dictionaries are loaded before the window is shown, so it opens on freshly read
     ''' data.
     ''' </summary>
-    Private Sub MenuOutilsDicoMAJ_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsDicoMAJ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsDicoMAJ.Click
         modOutils.ChargerDicos("G")
         modOutils.ChargerDicos("P")
         modOutils.ChargerDicos("N")
         frmDictionnaire.Visible = True
     End Sub
-    Private Sub MenuOutilsDicos_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsDicos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsDicos.Click
 
         ' Switching dictionaries off also disables their two sub-items, so the update window and
         ' the entry-time lookup cannot be reached while dictionaries are unused. Switching back on
@@ -135,7 +135,7 @@ Partial Public Class frmSaisieActe
         End If
     End Sub
 
-    Private Sub MenuOutilsDicoSaisieacte_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsDicoSaisieacte_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsDicoSaisieacte.Click
 
         If iniUtilisationDicoSaisieActe Then
             iniUtilisationDicoSaisieActe = False
@@ -144,7 +144,7 @@ Partial Public Class frmSaisieActe
         End If
     End Sub
 
-    Private Sub MenuOutilsNumerotation_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsNumerotation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsNumerotation.Click
         If iniNumerotationAuto Then
             iniNumerotationAuto = False
         Else
@@ -160,7 +160,7 @@ Partial Public Class frmSaisieActe
         End If
     End Sub
 
-    Private Sub MenuOutilsSaisieNMD_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsSaisieNMD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsSaisieNMD.Click
         If iniSaisieNMD Then
             iniSaisieNMD = False
         Else
@@ -277,7 +277,7 @@ Partial Public Class frmSaisieActe
         End If
     End Sub
 
-    Private Sub MenuOutilsRecherche_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsRecherche_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsRecherche.Click
         frmRechercheActe.Visible = True
     End Sub
     Private Sub MenuOutilsStat_Click(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -1,4 +1,19 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
 Public Class OutilsTests
+
+    ' Appelle un gestionnaire d'événement privé d'une fenêtre, comme le ferait un clic
+    Private Sub Declencher(ByVal forme As Object, ByVal gestionnaire As String, ByVal sender As Object)
+        forme.GetType().GetMethod(gestionnaire, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(forme, New Object() {sender, EventArgs.Empty})
+    End Sub
+
+    ' Dossier de données vide propre au test
+    Private Function DossierTemporaire() As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "sa3_outils_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
 
     ' Conversion d'une date républicaine ; renvoie "jj/mm/aaaa" (0/0/0 si non convertible)
     Private Function Convertir(ByVal jour As String, ByVal mois As String, ByVal annee As String) As String
@@ -48,6 +63,49 @@ Public Class OutilsTests
         Assert.Equal("12/XXXX/5", jour & "/" & mois & "/" & annee)
         Assert.Equal("0/0/0", Convertir("1", "VEND", "15"))
         Assert.Equal("0/0/0", Convertir("", "VEND", "2"))
+    End Sub
+
+    <Fact>
+    Public Sub FenetreCalendrierAfficheLaDateGregorienne()
+        Dim f As frmCalendrier = Global.SaisieActe3.My.MyProject.Forms.frmCalendrier
+        f.txtJour.Text = "6"
+        f.cboMois.SelectedIndex = 12    ' COMP
+        f.txtAnnee.Text = "7"
+        Declencher(f, "btnConvertir_Click", f.btnConvertir)
+        Assert.Equal("dimanche 22 septembre 1799", f.lblResultat.Text)
+        f.cboMois.SelectedIndex = -1
+        Declencher(f, "btnConvertir_Click", f.btnConvertir)
+        Assert.Equal("Cette date républicaine n'est pas convertible !", f.lblResultat.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DictionnaireAjouteUnMotQueLaSaisieCompletepuisLeRetire()
+        Global.SaisieActe3.modDefinition.sDirSaisieacte = DossierTemporaire()
+        Global.SaisieActe3.modDefinition.iniUtilisationDico = True
+        Global.SaisieActe3.modDefinition.iniUtilisationDicoSaisieActe = True
+        Global.SaisieActe3.modDefinition.iniBeepDico = False
+        Dim f As frmDictionnaire = Global.SaisieActe3.My.MyProject.Forms.frmDictionnaire
+        Global.SaisieActe3.modOutils.ChargerDicos("P")
+        Assert.Equal(6, f.ListBox2.Items.Count)    ' liste de départ des prénoms
+
+        f.txtMotChoisi2.Text = "zéphirin"
+        Declencher(f, "btnAjouter_Click", f.btnAjouter2)
+        Assert.Contains("zéphirin", f.ListBox2.Items.Cast(Of String)())
+        Assert.Contains("zéphirin", File.ReadAllLines(Path.Combine(Global.SaisieActe3.modDefinition.sDirSaisieacte, "SA_dicoprenom.dic"), System.Text.Encoding.Default))
+
+        ' la saisie semi-automatique complète "zép" en "zéphirin" dans une zone de prénom
+        Dim zone As New TextBox With {.Name = "txtNPrenom"}
+        For Each c As Char In "zép"
+            Dim touche As New KeyPressEventArgs(c)
+            If Not Global.SaisieActe3.modOutils.TraitementMotsDicos(zone, touche) Then zone.SelectedText = c
+        Next
+        Assert.Equal("zéphirin", zone.Text)
+
+        f.ListBox2.SelectedItem = "zéphirin"
+        Assert.Equal("zéphirin", f.txtMotChoisi2.Text)
+        Declencher(f, "btnOter_Click", f.btnOter2)
+        Assert.DoesNotContain("zéphirin", f.ListBox2.Items.Cast(Of String)())
+        Assert.Equal(6, File.ReadAllLines(Path.Combine(Global.SaisieActe3.modDefinition.sDirSaisieacte, "SA_dicoprenom.dic")).Length)
     End Sub
 
 End Class
