@@ -4,8 +4,8 @@ Partial Public Class frmMariage
     ''' <summary>
     ''' -1 means no saved size, and the load handler then keeps the designer size.
     ''' </summary>
-    Private LargeurMariage As Integer
-    Private HauteurMariage As Integer
+    Private LargeurMariage As Integer = -1
+    Private HauteurMariage As Integer = -1
 
     Private Sub txtMNomLui_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMNomLui.Validated
         TraiterValiderChampPatronyme(sender, Me.ErrorProviderM)
@@ -419,7 +419,7 @@ Partial Public Class frmMariage
         ValiderFicheMariage(True)
     End Sub
 
-    Private Sub frmMariage_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMariage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' -1 means no stored size, so the designer width and height are kept.
         If LargeurMariage <> -1 Then Me.Width = LargeurMariage
         If HauteurMariage <> -1 Then Me.Height = HauteurMariage
@@ -434,7 +434,7 @@ Partial Public Class frmMariage
 
     End Sub
 
-    Private Sub frmMariage_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmMariage_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim bCancel As Boolean
         ' e.Cancel takes whatever bCancel holds after the call. It starts False, so the close goes
         ' ahead unless the call changes it.
@@ -442,14 +442,14 @@ Partial Public Class frmMariage
         e.Cancel = bCancel
     End Sub
 
-    Private Sub frmMariage_Move(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMariage_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         ' This keeps the shared position current so a later load or record switch restores it.
         PositionFenetreX = Me.Location.X
         PositionFenetreY = Me.Location.Y
     End Sub
 
     ' Pour le raccourci clavier
-    Private Sub frmMariage_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmMariage_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim iSens As Integer = -1
         ' Touches F11 à F12
         Select Case e.KeyCode

@@ -9,7 +9,7 @@ Partial Public Class frmNotaire1
     ''' <summary>
     ''' A value of -1 leaves the designer size unchanged at load.
     ''' </summary>
-    Private LargeurNotaire1, HauteurNotaire1 As Integer
+    Private LargeurNotaire1 As Integer = -1, HauteurNotaire1 As Integer = -1
 
     Private Sub frmNotaire1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
         Chaine = "FormClosed de frmNotaire1" & vbCrLf & e.CloseReason.ToString
@@ -22,7 +22,7 @@ Partial Public Class frmNotaire1
 
 #Region "Déplacement du feuillet"
 
-    Private Sub frmNotaire1_Load(sender As Object, e As System.EventArgs)
+    Private Sub frmNotaire1_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
         ' The size remembered from the last close is applied before placing the window.
         If LargeurNotaire1 <> -1 Then Me.Width = LargeurNotaire1
@@ -32,7 +32,7 @@ Partial Public Class frmNotaire1
 
     End Sub
 
-    Private Sub frmNotaire1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmNotaire1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Cancel As Boolean
 
         ' FormeClosing decides whether closing is cancelled; the result is only copied here.
@@ -41,14 +41,14 @@ Partial Public Class frmNotaire1
 
     End Sub
 
-    Private Sub frmNotaire1_Move(sender As Object, e As System.EventArgs)
+    Private Sub frmNotaire1_Move(sender As Object, e As System.EventArgs) Handles Me.Move
         ' Keeps PositionFenetreX and PositionFenetreY current so the next Load can restore the
         ' window there.
         PositionFenetreX = Me.Location.X
         PositionFenetreY = Me.Location.Y
     End Sub
 
-    Private Sub frmNotaire1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmNotaire1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Nofiche As Integer = -1
 
         Select Case e.KeyCode

@@ -95,19 +95,19 @@ Partial Public Class frmNotaire1
         e.Handled = TraitementF9F10(1, sender, e)
     End Sub
 
-    Private Sub txtN1NoteBene1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtN1NoteLui.KeyDown
+    Private Sub txtN1NoteBene1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtN1NoteBene1.KeyDown
         e.Handled = TraitementF9F10(2, sender, e)
     End Sub
 
-    Private Sub txtN1NoteBene2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtN1NoteBene1.KeyDown
+    Private Sub txtN1NoteBene2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtN1NoteBene2.KeyDown
         e.Handled = TraitementF9F10(3, sender, e)
     End Sub
 
-    Private Sub txtN1NoteBene3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtN1NoteBene2.KeyDown
+    Private Sub txtN1NoteBene3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtN1NoteBene3.KeyDown
         e.Handled = TraitementF9F10(4, sender, e)
     End Sub
 
-    Private Sub txtN1NoteBene4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtN1NoteBene3.KeyDown
+    Private Sub txtN1NoteBene4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtN1NoteBene4.KeyDown
         e.Handled = TraitementF9F10(5, sender, e)
     End Sub
 
@@ -254,19 +254,19 @@ Partial Public Class frmNotaire1
         Call TraiterValiderChampNote(DirectCast(sender, System.Windows.Forms.TextBox), ErrorProviderN1, 150)
     End Sub
 
-    Private Sub txtN1NoteBene1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtN1NoteLui.Validated
+    Private Sub txtN1NoteBene1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtN1NoteBene1.Validated
         Call TraiterValiderChampNote(DirectCast(sender, System.Windows.Forms.TextBox), ErrorProviderN1, 150)
     End Sub
 
-    Private Sub txtN1NoteBene2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtN1NoteBene1.Validated
+    Private Sub txtN1NoteBene2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtN1NoteBene2.Validated
         Call TraiterValiderChampNote(DirectCast(sender, System.Windows.Forms.TextBox), ErrorProviderN1, 150)
     End Sub
 
-    Private Sub txtN1NoteBene3_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtN1NoteBene2.Validated
+    Private Sub txtN1NoteBene3_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtN1NoteBene3.Validated
         Call TraiterValiderChampNote(DirectCast(sender, System.Windows.Forms.TextBox), ErrorProviderN1, 150)
     End Sub
 
-    Private Sub txtN1NoteBene4_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtN1NoteBene3.Validated
+    Private Sub txtN1NoteBene4_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtN1NoteBene4.Validated
         Call TraiterValiderChampNote(DirectCast(sender, System.Windows.Forms.TextBox), ErrorProviderN1, 150)
     End Sub
 
