@@ -419,6 +419,18 @@ Partial Public Class frmMariage
         ValiderFicheMariage(True)
     End Sub
 
+    ''' <summary>
+    ''' Sous Mono, fixer Minimum = 1 dans InitializeComponent change la valeur du numéro de fiche
+    ''' et déclenche ValueChanged, qui rappelle l'instance par défaut en cours de création : le
+    ''' changement de fiche est donc inhibé pendant la construction.
+    ''' </summary>
+    Public Sub New()
+        Dim bSauve As Boolean = bChangementDeFicheDemande
+        bChangementDeFicheDemande = True
+        InitializeComponent()
+        bChangementDeFicheDemande = bSauve
+    End Sub
+
     Private Sub frmMariage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' -1 means no stored size, so the designer width and height are kept.
         If LargeurMariage <> -1 Then Me.Width = LargeurMariage

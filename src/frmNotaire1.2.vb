@@ -22,6 +22,18 @@ Partial Public Class frmNotaire1
 
 #Region "Déplacement du feuillet"
 
+    ''' <summary>
+    ''' Sous Mono, fixer Minimum = 1 dans InitializeComponent change la valeur du numéro de fiche
+    ''' et déclenche ValueChanged, qui rappelle l'instance par défaut en cours de création : le
+    ''' changement de fiche est donc inhibé pendant la construction.
+    ''' </summary>
+    Public Sub New()
+        Dim bSauve As Boolean = bChangementDeFicheDemande
+        bChangementDeFicheDemande = True
+        InitializeComponent()
+        bChangementDeFicheDemande = bSauve
+    End Sub
+
     Private Sub frmNotaire1_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
         ' The size remembered from the last close is applied before placing the window.
