@@ -180,28 +180,28 @@ Partial Public Class frmSaisieActe
     ''' The third argument to TraitementEtat carries the short-format option from
     ''' MenuOutilsFormatCourt. Report handlers differ only by the first argument, the report code.
     ''' </summary>
-    Private Sub MenuOutilsB_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsB.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(11, True, True)
         Else
             modEtatCode.TraitementEtat(11, True, False)
         End If
     End Sub
-    Private Sub MenuOutilsCN_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsCN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsCN.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(21, True, True)
         Else
             modEtatCode.TraitementEtat(21, True, False)
         End If
     End Sub
-    Private Sub MenuOutilsCM_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsCM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsCM.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(22, True, True)
         Else
             modEtatCode.TraitementEtat(22, True, False)
         End If
     End Sub
-    Private Sub MenuOutilsCD_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsCD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsCD.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(23, True, True)
         Else
@@ -230,7 +230,7 @@ Partial Public Class frmSaisieActe
         End If
     End Sub
 
-    Private Sub MenuOutilsAN_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsAN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsAN.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(31, True, True)
         Else
@@ -280,7 +280,7 @@ Partial Public Class frmSaisieActe
     Private Sub MenuOutilsRecherche_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         frmRechercheActe.Visible = True
     End Sub
-    Private Sub MenuOutilsStat_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsStat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsStat.Click
         modOutils.Statistique()
     End Sub
     Private Sub MenuAProposDeSaisieActe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuAProposDeSaisieActe.Click
