@@ -134,13 +134,14 @@ Module modEtatCode
             'Affectation du nom de fichier
             nom_bnp_etat_save = varSaveFileDialog.FileName
 
-            ' Encoding.Default is the system ANSI code page, which matches the \ansi declaration
-            ' written below, so accented letters go out as single bytes of that code page. The
+            ' Code page 1252 is the Windows ANSI code page, which matches the \ansi declaration
+            ' written below, so accented letters go out as single bytes of that code page (under
+            ' Mono, Encoding.Default is UTF-8 with a mark that hides the RTF header). The
             ' False argument overwrites an existing file. If opening fails, nothing is written and
             ' the routine leaves without creating the report.
             Try
                 ' Double-cliquer sur "StreamWriter" pour afficher l'aide.
-                fichier_etat = New StreamWriter(nom_bnp_etat_save, False, System.Text.Encoding.Default)
+                fichier_etat = New StreamWriter(nom_bnp_etat_save, False, System.Text.Encoding.GetEncoding(1252))
             Catch ex As Exception
                 ' Une erreur s'est produite à l'ouverture
                 ' du fichier.
@@ -402,10 +403,11 @@ Module modEtatCode
                             If noetat = 11 Or noetat = 26 Then
                                 CompteurR = CompteurR + 1
                                 NbLigne = EtatRecensement(Fiche, True)
-                                ' At j = 0 there is no previous record, so cle, corps and cle2
-                                ' stay empty. The first census record therefore gets its header
-                                ' unless its place, house and household fields are all empty.
-                                If j = 0 Then
+                                ' Before the first census record (iCountetat = 0) there is no
+                                ' previous one, so cle, corps and cle2 stay empty. The first census
+                                ' record therefore gets its header unless its place, house and
+                                ' household fields are all empty.
+                                If iCountetat = 0 Then
                                     cle = ""
                                     entete = Fiche(22)
                                     corps = ""
@@ -417,7 +419,7 @@ Module modEtatCode
                                 ' household. cle, corps and cle2 take the values of the census
                                 ' record written just before, so the tests below compare each
                                 ' record with its predecessor in output order.
-                                If j > 0 Then
+                                If iCountetat > 0 Then
                                     cle = entete
                                     entete = Fiche(22)
                                     corps = filtrefiche
@@ -430,7 +432,7 @@ Module modEtatCode
                                 ' restarts before this record is counted, so the record belongs to
                                 ' the new place. Example: three records at A followed by one at B
                                 ' write "Soit 3 personnes à A" just before B's first line.
-                                If j > 0 And cle <> entete Then
+                                If iCountetat > 0 And cle <> entete Then
                                     Chaine = ""
                                     Chaine = Chaine + fin
                                     fichier_etat.WriteLine(Chaine)
@@ -470,7 +472,7 @@ Module modEtatCode
                 Chaine = ""
                 Chaine = Chaine + fin
                 fichier_etat.WriteLine(Chaine)
-                Chaine = " Soit " + iCountRecens.ToString + " personnes à " + cle
+                Chaine = " Soit " + iCountRecens.ToString + " personnes à " + entete
                 Chaine = Chaine + fin
                 fichier_etat.WriteLine(Chaine)
                 Chaine = ""
