@@ -55,8 +55,8 @@ Public Class EtatsTests
     <Fact>
     Public Sub ChaqueFamilleDEtatFormateSesFichesDuPetitFichier()
         ChargerPetitFichier(
-            UneFiche("B", "05", "03", "1750", "Jean", "MARTIN", "6=Pierre", "7=MARTIN", "8=BERNARD", "9=Anne", "31=M", "23=DURAND", "24=Paul", "25=PETIT", "26=Jeanne"),
-            UneFiche("M", "12", "06", "1748", "Louis", "ALBERT", "12=ZOE", "13=Claire"),
+            UneFiche("B", "05", "03", "1750", "Jean", "MARTIN", "6=Pierre", "7=MARTIN", "8=Anne", "9=BERNARD", "31=M", "23=Paul", "24=DURAND", "25=Jeanne", "26=PETIT"),
+            UneFiche("M", "12", "06", "1748", "Louis", "ALBERT", "12=Claire", "13=ZOE"),
             UneFiche("S", "01", "02", "1760", "Jacques", "MARTIN", "31=60 ans"),
             UneFiche("N", "18", "BRUM", "8", "Rose", "BLANC", "31=F"),
             UneFiche("N10", "10", "10", "1770", "Pierre", "NOTAIRE", "12=Jean", "13=HERITIER"),
@@ -64,14 +64,14 @@ Public Class EtatsTests
 
         ' Naissance, format court : une ligne sans \par, les parents entre parenthèses
         Assert.Equal(1, EtatNaissance(Champs(1), True, True))
-        Assert.Equal("Le \cf1\b\f1 05-03-1750\cf0\b0\f0  Baptême de \cf1\b\f1MARTIN Jean\cf0\b0\f0  (de Pierre et Anne BERNARD)", LigneChaine(0))
+        Assert.Equal("Le \cf1\b\f1 05-03-1750\cf0\b0\f0  Baptême de \cf1\b\f1MARTIN Jean\cf0\b0\f0  (de Pierre et BERNARD Anne)", LigneChaine(0))
         ' Format long : nom, filiation, père, mère, parrain, marraine
         Assert.Equal({"Le \cf1\b\f1 05-03-1750\cf0\b0\f0  Baptême de \cf1\b\f1MARTIN Jean\cf0\b0\f0 \par",
-                      "   fils de \par", "   MARTIN Pierre et de\par", "   Anne BERNARD\par",
-                      "   Parrain : Paul DURAND\par", "   Marraine : Jeanne PETIT\par"}, Lignes(EtatNaissance(Champs(1), True, False)))
+                      "   fils de \par", "   MARTIN Pierre et de\par", "   BERNARD Anne\par",
+                      "   Parrain : DURAND Paul\par", "   Marraine : PETIT Jeanne\par"}, Lignes(EtatNaissance(Champs(1), True, False)))
         ' Mariage, format court : l'époux puis l'épouse sur deux lignes
         Assert.Equal({"Le \cf1\b\f1 12-06-1748\cf0\b0\f0  Mariage de \cf1\b\f1ALBERT Louis\cf0\b0\f0 \par",
-                      "              avec  \cf1\b\f1Claire ZOE\cf0\b0\f0 "}, Lignes(EtatMariage(Champs(2), True, True)))
+                      "              avec  \cf1\b\f1ZOE Claire\cf0\b0\f0 "}, Lignes(EtatMariage(Champs(2), True, True)))
         ' Décès, format long : l'âge suit le nom
         Assert.Equal({"Le \cf1\b\f1 01-02-1760\cf0\b0\f0  Sépulture de \cf1\b\f1MARTIN Jacques\cf0\b0\f0  (60 ans)\par"}, Lignes(EtatDeces(Champs(3), True, False)))
         ' Date républicaine : le mois reste en lettres, l'année sur deux chiffres
@@ -83,6 +83,32 @@ Public Class EtatsTests
         ' Recensement : lieu, maison et ménage, puis la personne
         Assert.Equal({" Recensement à : Bourg, maison n° 1, ménage n° 3 de\par",
                       " \cf1\b\f1CENS Paul\cf0\b0\f0 \par"}, Lignes(EtatRecensement(Champs(6), True)))
+    End Sub
+
+    <Fact>
+    Public Sub LeFormatCourtOmetLesParentsVidesEtNommeLeConjointPrecedent()
+        Dim f() As String = UneFiche("D", "02", "01", "1795", "Claude", "ANDRE").Split(CChar(vbTab))
+        Assert.Equal(1, EtatDeces(f, False, True))
+        Assert.Equal("Le  02-01-1795  Décès de ANDRE Claude ", LigneChaine(0))
+        ' Les champs vides reçoivent "..." dans le tableau de l'appelant
+        Assert.Equal("...", f(6))
+        f = UneFiche("S", "01", "02", "1760", "Jacques", "MARTIN", "10=Marie", "11=DURAND").Split(CChar(vbTab))
+        EtatDeces(f, False, True)
+        Assert.Equal("Le  01-02-1760  Sépulture de MARTIN Jacques  ( veuf(ve) de DURAND Marie)", LigneChaine(0))
+    End Sub
+
+    <Fact>
+    Public Sub LeTriCroissantRangeLesClesEtGardeLOrdreDesEgales()
+        ' Clés "aaaammjj" comme celles des états chronologiques et du tri chronologique ; le
+        ' 18 brumaire an VIII passe par CalculerDateGregorienne. La case de trop (clé Nothing, rang 0 :
+        ' l'entête) reste en tête, la clé "00000000" d'un recensement vient ensuite.
+        Dim j, m, a As Short
+        Global.SaisieActe3.modCalendrierCode.CalculerDateGregorienne("18", "BRUM", "8", j, m, a)
+        Dim cles() As String = {a.ToString("0000") & m.ToString("00") & j.ToString("00"), "17500305", "00000000", "17500305", Nothing}
+        Dim rangs() As Integer = {1, 2, 3, 4, 0}
+        TriCroissant(cles, rangs)
+        Assert.Equal({Nothing, "00000000", "17500305", "17500305", "17991109"}, cles)
+        Assert.Equal({0, 3, 2, 4, 1}, rangs)
     End Sub
 
 End Class
