@@ -192,9 +192,10 @@ Partial Module modExportImport
 
         Dim le As String = DateTime.Now.ToLongDateString()
         Dim hms As String = DateTime.Now.ToLongTimeString()
-        ' The header value is scaled down by 1000, minus 1. For example, 75000 gives 74. When the
-        ' result is 0 or less, depart and region stay Nothing when passed to the writers.
-        Dim NoRegion As Integer = CInt(FicheEntete(1) / 1000 - 1)
+        ' The department of the INSEE code (its first two characters, 2A and 2B counting as 20),
+        ' minus 1. For example, 75056 gives 74 and 2A004 gives 19. When the result is 0 or less,
+        ' depart and region stay Nothing when passed to the writers.
+        Dim NoRegion As Integer = CInt(Val(Left(FicheEntete(1), 2).Replace("2A", "20").Replace("2B", "20"))) - 1
         Dim depart As String = Nothing
         Dim region As String = Nothing
         Dim iFicheNonExportees As Integer = 0

@@ -9,8 +9,6 @@ Partial Module modExportImport
         Dim Fw As StreamWriter = Nothing
         Dim FichierLecture As String = ""
         Dim FichierEcriture As String = ""
-        Dim Fiche() As String
-        Dim Nouvelle() As String
 
         ' LECTURE FICHIER
         FichierLecture = ChoisirRepertoireLecture("titre1")
@@ -36,6 +34,20 @@ Partial Module modExportImport
         End If
 
         Fw = New StreamWriter(FichierEcriture, False, System.Text.Encoding.Default)
+
+        ConvertirNimegueAncienNouveau(Fr, Fw)
+
+        Fr.Close()
+        Fw.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' Converts each old-format DRH line read from Fr into the new format and writes it to Fw.
+    ''' </summary>
+    Private Sub ConvertirNimegueAncienNouveau(ByVal Fr As StreamReader, ByVal Fw As StreamWriter)
+        Dim Fiche() As String
+        Dim Nouvelle() As String
 
         Do While Not Fr.EndOfStream
 
@@ -128,10 +140,6 @@ Partial Module modExportImport
             Fw.WriteLine(modDefinition.Chaine)
 
         Loop
-
-        Fr.Close()
-        Fw.Close()
-
     End Sub
 
 #End Region

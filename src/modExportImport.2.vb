@@ -251,6 +251,8 @@ Partial Module modExportImport
         ' Lecture et contrôle de la ligne d'entête
         SR = New System.IO.StreamReader(NomFichier, System.Text.Encoding.UTF8)
         Chaine = SR.ReadLine
+        ' An empty file gives Nothing: it is read as an empty header, refused below.
+        If Chaine Is Nothing Then Chaine = ""
         sChamps = Chaine.Split(";"c)
         NbChamps = UBound(sChamps) + 1
 

@@ -193,6 +193,7 @@ Partial Module modExportImport
             If String.Compare(sChamps(0), "Transcription") = 0 Then type_acte_SA = "T"
             If String.Compare(sChamps(0), "Divers Deces") = 0 Then type_acte_SA = "W"
             If String.Compare(sChamps(0), "MPF") = 0 Then type_acte_SA = "MPF"
+            If String.Compare(sChamps(0), "Mort pour la France") = 0 Then type_acte_SA = "MPF"
 
             ' Either a wrong field count or an unmatched type rejects the line. The message lists
             ' each cause that applies.

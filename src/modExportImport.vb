@@ -83,10 +83,10 @@ Partial Module modExportImport
                 Case "N30", "CAN"
                     NbCA += 1
                     NbTot += 1
-                Case "N20", "N21", "N22", "N23", "N24"
+                Case "N10", "N11", "N12", "N13", "N14"
                     NbAPa += 1
                     NbTot += 1
-                Case "N10", "N11", "N12", "N13", "N14"
+                Case "N20", "N21", "N22", "N23", "N24"
                     NbDiNotA += 1
                     NbTot += 1
             End Select
