@@ -40,9 +40,9 @@ Partial Module modExportImport
         SW.Write(Chaine)
 
         Select Case Fiche(0)
-            Case "N", "B", "R", "Z"
+            Case "N", "B", "R", "Z", "b"
                 SW.WriteLine("1 BIRT")
-            Case "S", "D", "T", "W", "MPF"
+            Case "S", "D", "T", "W", "MPF", "s"
                 SW.WriteLine("1 DEAT")
         End Select
 
@@ -95,10 +95,10 @@ Partial Module modExportImport
         ' note, so they must stay directly after it.
         Select Case Fiche(0)
             Case "N" : Chaine = String.Format("2 NOTE Naissance de {0} {1}", Fiche(4), Fiche(5))
-            Case "B" : Chaine = String.Format("2 NOTE Baptême de {0} {1}", Fiche(4), Fiche(5))
+            Case "B", "b" : Chaine = String.Format("2 NOTE Baptême de {0} {1}", Fiche(4), Fiche(5))
             Case "R" : Chaine = String.Format("2 NOTE Reconnaissance de {0} {1}", Fiche(4), Fiche(5))
             Case "Z" : Chaine = String.Format("2 NOTE Acte non connu de {0} {1}", Fiche(4), Fiche(5))
-            Case "S" : Chaine = String.Format("2 NOTE Sépulture de {0} {1} ({2})", Fiche(4), Fiche(5), Fiche(31))
+            Case "S", "s" : Chaine = String.Format("2 NOTE Sépulture de {0} {1} ({2})", Fiche(4), Fiche(5), Fiche(31))
             Case "D" : Chaine = String.Format("2 NOTE Décès de {0} {1} ({2})", Fiche(4), Fiche(5), Fiche(31))
             Case "T" : Chaine = String.Format("2 NOTE Transcription de {0} {1} ({2})", Fiche(4), Fiche(5), Fiche(31))
             Case "W" : Chaine = String.Format("2 NOTE Acte non connu de {0} {1}", Fiche(4), Fiche(5))
@@ -127,7 +127,7 @@ Partial Module modExportImport
 
         ' The spouse line is written only for death-type codes. For birth codes, Fiche(10) and
         ' Fiche(11) are not exported.
-        If (Fiche(0) = "S" Or Fiche(0) = "D" Or Fiche(0) = "T" Or Fiche(0) = "MPF" Or Fiche(0) = "W") Then
+        If (Fiche(0) = "S" Or Fiche(0) = "s" Or Fiche(0) = "D" Or Fiche(0) = "T" Or Fiche(0) = "MPF" Or Fiche(0) = "W") Then
             If Fiche(10).Length <> 0 Or Fiche(11).Length <> 0 Then
                 Chaine = String.Format("3 CONT Conjoint(e) : {0} {1} ({2})", Fiche(10), Fiche(11), Fiche(32))
                 SW.WriteLine(Chaine)

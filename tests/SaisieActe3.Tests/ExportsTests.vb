@@ -232,11 +232,12 @@ Public Class ExportsTests
         Return lignes
     End Function
 
+    ''' <summary>Le baptême ("b", ancien code en minuscule) est exporté comme le baptême "B".</summary>
     <Fact>
     Public Sub ExportGedcom_Individus()
-        Dim g() As String = Gedcom(Fiche50(0, "N", 1, "5", 2, "3", 3, "1820", 4, "Jean", 5, "MARTIN", 31, "M", 6, "Pierre", 7, "MARTIN", 22, "Vizzavona"),
+        Dim g() As String = Gedcom(Fiche50(0, "b", 1, "5", 2, "3", 3, "1820", 4, "Jean", 5, "MARTIN", 31, "M", 6, "Pierre", 7, "MARTIN", 22, "Vizzavona"),
                                    Fiche50(0, "D", 1, "01", 2, "12", 3, "1830", 4, "Rose", 5, "PAOLI", 35, "F", 31, "60 ans"))
-        Assert.Equal({"0 @I1@ INDI", "1 NAME Jean/MARTIN/", "1 SEX M", "1 BIRT", "2 DATE 05 MAR 1820", "2 PLAC Ajaccio,2A004,20,Corse,FRANCE,Vizzavona", "2 NOTE Naissance de Jean MARTIN"}, g.Take(7).ToArray())
+        Assert.Equal({"0 @I1@ INDI", "1 NAME Jean/MARTIN/", "1 SEX M", "1 BIRT", "2 DATE 05 MAR 1820", "2 PLAC Ajaccio,2A004,20,Corse,FRANCE,Vizzavona", "2 NOTE Baptême de Jean MARTIN"}, g.Take(7).ToArray())
         Assert.Contains("3 CONT Père : Pierre MARTIN ()", g)
         Dim i As Integer = Array.IndexOf(g, "0 @I2@ INDI")
         Assert.Equal({"1 NAME Rose/PAOLI/", "1 SEX F", "1 DEAT", "2 DATE 01 DEC 1830"}, g.Skip(i + 1).Take(4).ToArray())
