@@ -477,7 +477,7 @@ Partial Public Class frmSaisieActe
     ''' Ctrl+Alt+NumPad5 toggles administration mode. Entering it needs the modal password dialog,
     ''' and only bPwd set to True reveals the administration menu. Leaving it needs no password.
     ''' </summary>
-    Private Sub frmSaisieActe_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmSaisieActe_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.Alt And e.Control And e.KeyCode = Keys.NumPad5 Then
             ' bAdministrateur only tracks whether the menu is currently revealed. It is reset on
             ' every exit, so each entry asks for the password again.

@@ -997,6 +997,7 @@ Partial Class frmSaisieActe
         Me.HelpProvider1.SetHelpNavigator(Me, CType(resources.GetObject("$this.HelpNavigator"), System.Windows.Forms.HelpNavigator))
         Me.HelpProvider1.SetHelpString(Me, resources.GetString("$this.HelpString"))
         Me.MainMenuStrip = Me.MenuStrip1
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Name = "frmSaisieActe"
         Me.HelpProvider1.SetShowHelp(Me, CType(resources.GetObject("$this.ShowHelp"), Boolean))
