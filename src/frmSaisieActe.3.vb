@@ -538,13 +538,13 @@ Partial Public Class frmSaisieActe
         sr = New StreamReader(FICHIER_S1, System.Text.Encoding.Default)
         sw = New StreamWriter(FICHIER_S2, False, System.Text.Encoding.Default)
         ' The input must hold whole records of four lines. If the last record is short, ReadLine
-        ' returns Nothing for the missing lines, and sContext.Contains then throws.
+        ' returns Nothing for the missing lines, and that record is not written.
         Do While Not sr.EndOfStream
             sDef = sr.ReadLine()
             sNat = sr.ReadLine()
             stemp = sr.ReadLine()
             sContext = sr.ReadLine()
-            If sContext.Contains("Louise BERTRANDOU") Then
+            If sContext IsNot Nothing AndAlso sContext.Contains("Louise BERTRANDOU") Then
                 Dim sPrenom, sNom As String
                 Dim scoupe() As String
                 Dim position As Integer

@@ -195,8 +195,10 @@ Module modDoublons
                 ' the id.
                 ChampE = LigneE(58)
                 debutMot = ChampE.IndexOf("Lieu mariage projeté :", 0)
+                ' Sans ce texte, la ligne n'a rien à corriger : elle ne va ni dans le fichier corrigé ni dans la liste des ID
+                If debutMot = -1 Then Continue While
                 finMot = ChampE.IndexOf(".", debutMot)
-                If finMot = -1 Then
+                If finMot = -1 Or finMot + 2 > ChampE.Length Then
                     MotsComplet = ChampE.Substring(debutMot)
                 Else
                     ' The +2 removes the period and the character after it, usually a space.
