@@ -119,9 +119,11 @@ Public Class frmEntete
 
         EnregistrerFichier(NomFichierUtilise, ToutesLesFiches, NbFiche)
         Me.Visible = False
-        My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
-        ' Création d'un fichier (bouton du nom actif) : choix du type de la première fiche
-        If btnNomFichier.Enabled Then
+        If Not btnNomFichier.Enabled Then
+            ' Identifiant : le menu désactivé à l'ouverture de l'entête redevient actif
+            My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
+        Else
+            ' Création d'un fichier : choix du type de la première fiche
             My.Forms.frmSaisieActe.grpbChoixBMS.Enabled = True
             My.Forms.frmSaisieActe.grpbChoixBMS.Visible = True
         End If
@@ -134,9 +136,11 @@ Public Class frmEntete
         PositionFenetreX = Me.Location.X
         PositionFenetreY = Me.Location.Y
         Me.Visible = False
-        My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
         ' Identifiant : le fichier ouvert reste tel quel
-        If Not btnNomFichier.Enabled Then Exit Sub
+        If Not btnNomFichier.Enabled Then
+            My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
+            Exit Sub
+        End If
 
         ' Création abandonnée : retour à l'état sans fichier
         BoolCreationFichier = False

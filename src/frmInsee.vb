@@ -5,13 +5,19 @@ Public Class frmInsee
     ' **************************************************************************
     Private Sub lstDepartement_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDepartement.SelectedIndexChanged
         Dim nodep As Integer = lstDepartement.SelectedIndex
+        Dim sNumero As String
+        Dim sInsee As String
         lstCommune.Items.Clear()
         If nodep < 0 Then Exit Sub
-        ' Les départements sont rangés dans l'ordre de leur numéro : l'index 0 est le département 1
+        ' Le numéro du département est en tête de son nom ("01 Ain") ; la Corse (2A, 2B) est codée 20
+        sNumero = DepartInsee(nodep).Substring(0, 2).Replace("A", "0").Replace("B", "0")
         lstCommune.BeginUpdate()
         For pos As Integer = 0 To NbCodesPostaux - 1
-            If Commune(pos).nodep = nodep + 1 Then
-                lstCommune.Items.Add(Format(Commune(pos).nocp, "00000") & "  " & Format(Commune(pos).noinsee, "00000") & "  " & Commune(pos).commune)
+            If Commune(pos).nodep = CInt(Val(sNumero)) Then
+                ' Le texte de région remplace le début du N° Insee (2A004 pour Ajaccio)
+                sInsee = Format(Commune(pos).noinsee, "00000")
+                If RegionInsee(nodep) <> "" Then sInsee = RegionInsee(nodep) & Format(Commune(pos).noinsee Mod 1000, "000")
+                lstCommune.Items.Add(Format(Commune(pos).nocp, "00000") & "  " & sInsee & "  " & Commune(pos).commune)
             End If
         Next
         lstCommune.EndUpdate()

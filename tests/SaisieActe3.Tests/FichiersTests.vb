@@ -1,4 +1,4 @@
-Imports System.IO.Compression
+Imports System.Windows.Forms
 
 ' Tests du menu Fichier : fichiers de dépouillement (.sz3 et ancien .sa3), entête, fichiers récents,
 ' réglages SA_SaisieActe.xml, liste Insee
@@ -162,6 +162,157 @@ Public Class FichiersTests
         Assert.Equal(0, modCompression.LireAncienFichierSA(renomme, lues, nb))
         Assert.EndsWith("autre nom.sa3", lues(0).Split(CChar(vbTab))(5))
         Assert.Equal("Pierre", lues(1).Split(CChar(vbTab))(4))
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------------
+    ' Menus Fichier de la fenêtre principale
+    ' ---------------------------------------------------------------------------------------------
+    Private Function Demarrer() As frmSaisieActe
+        Dim f As frmSaisieActe = Global.SaisieActe3.My.MyProject.Forms.frmSaisieActe
+        modOutils.InitialisationLancementProgramme()
+        ' Réglages (SA_SaisieActe.xml) dans le dossier du test
+        modDefinition.sDirSaisieacte = sDossier
+        modDefinition.BoolFichierOuvert = False
+        modDefinition.NomFichierUtilise = ""
+        ReDim modDefinition.ToutesLesFiches(0)
+        modDefinition.NbFiche = -1
+        modDefinition.TypeFicheEnCours = 0
+        modDefinition.AnneeOld = -1
+        Return f
+    End Function
+
+    Private Function EcrireRegistre(ByVal nom As String) As String
+        Dim chemin As String = Path.Combine(sDossier, nom)
+        modOutils.EnregistrerFichier(chemin, New String() {EnteteLimoges(), Naissance("01", "Pierre")}, 1)
+        Return chemin
+    End Function
+
+    <Fact>
+    Public Sub NouveauEcritLEnteteDuFichierPuisProposeLeChoixDuTypeDActe()
+        Dim f As frmSaisieActe = Demarrer()
+        f.MenuFichierNouveau.PerformClick()
+        Dim ent As frmEntete = Global.SaisieActe3.My.MyProject.Forms.frmEntete
+        Assert.True(ent.Visible)
+        Assert.True(ent.txtCommune.Visible)
+        ' 75 Paris : ses communes, puis la commune choisie donne le N° Insee et le nom
+        ent.cmbDepartement.SelectedIndex = 3
+        Assert.True(ent.cmbCommune.Visible)
+        Assert.False(ent.txtEInsee.Enabled)
+        ent.cmbCommune.SelectedIndex = 0
+        Assert.Equal("75056", ent.txtEInsee.Text)
+        Assert.Equal("Paris", ent.txtCommune.Text)
+        ent.cmbTypeDocument.SelectedIndex = 2
+        ent.txtECoteDocument.Text = "5 Mi 12"
+        ent.txtEAuteurSaisie.Text = "Marie Curie"
+        ent.txtEMailSaisie.Text = "marie@exemple.fr"
+        ent.txtEPenseBete.Text = "ligne 1" & vbNewLine & "ligne 2"
+        ' btnNomFichier ouvre une boîte de dialogue : on pose ce qu'elle donne
+        modDefinition.NomFichierUtilise = Path.Combine(sDossier, "paris.sz3")
+        ent.btnNomFichier.Text = "paris.sz3"
+        ent.btnValider.PerformClick()
+
+        Assert.False(ent.Visible)
+        Assert.True(f.grpbChoixBMS.Enabled)
+        Dim lues() As String = Nothing
+        Dim nb As Integer
+        Dim entete() As String = Nothing
+        modOutils.ChargerFichier(modDefinition.NomFichierUtilise, lues, nb, entete)
+        Assert.Equal(0, nb)
+        Assert.Equal("X", entete(0))
+        Assert.Equal("75056", entete(1))
+        Assert.Equal("Paris", entete(2))
+        Assert.Equal("5 Mi 12", entete(3))
+        Assert.Equal("Marie Curie", entete(4))
+        Assert.Equal("paris.sz3", entete(5))
+        Assert.Equal("marie@exemple.fr", entete(11))
+        Assert.Equal("e", entete(14))
+        Assert.Equal("ligne 1$ligne 2", entete(37))
+    End Sub
+
+    ' Annuler l'entête d'une création : pas de fichier, retour à l'état sans fichier
+    <Fact>
+    Public Sub AnnulerLEnteteDUneCreationNeLaissePasDeFichier()
+        Dim f As frmSaisieActe = Demarrer()
+        f.MenuFichierNouveau.PerformClick()
+        Dim ent As frmEntete = Global.SaisieActe3.My.MyProject.Forms.frmEntete
+        modDefinition.NomFichierUtilise = Path.Combine(sDossier, "abandon.sz3")
+        ent.btnAnnuler.PerformClick()
+        Assert.False(ent.Visible)
+        Assert.Equal("", modDefinition.NomFichierUtilise)
+        Assert.Equal(-1, modDefinition.NbFiche)
+        Assert.True(f.MenuFichierNouveau.Enabled)
+        Assert.False(File.Exists(Path.Combine(sDossier, "abandon.sz3")))
+    End Sub
+
+    ' Fichier récent 3, Identifiant (entête modifiée puis enregistrée), Fermer (liste des récents),
+    ' Quitter (réglages SA_SaisieActe.xml) relus au démarrage suivant
+    <Fact>
+    Public Sub RecentIdentifiantFermerQuitterGardentEnteteEtReglages()
+        Dim f As frmSaisieActe = Demarrer()
+        Dim chemin As String = EcrireRegistre("recent.sz3")
+        f.MenuFichierRecent3.Text = chemin
+        f.MenuFichierRecent3.PerformClick()
+        Assert.True(modDefinition.BoolFichierOuvert)
+        Assert.Equal(1, modDefinition.NbFiche)
+        Dim ent As frmEntete = Global.SaisieActe3.My.MyProject.Forms.frmEntete
+        Assert.Equal("Limoges", ent.txtCommune.Text)
+        Assert.Equal("ligne 1" & vbNewLine & "ligne 2", ent.txtEPenseBete.Text)
+
+        f.MenuFichierIdentifiant.PerformClick()
+        Assert.True(ent.Visible)
+        Assert.False(f.MenuFichierIdentifiant.Enabled)
+        ent.txtECoteDocument.Text = "5 E 99"
+        ent.btnValider.PerformClick()
+        Assert.True(f.MenuFichierIdentifiant.Enabled)
+
+        f.MenuFichierFermer.PerformClick()
+        Assert.Equal(chemin, modDefinition.iniFic1234(0))
+        Assert.Equal(chemin, f.MenuFichierRecent1.Text)
+        Assert.Equal(-1, modDefinition.NbFiche)
+        Dim lues() As String = Nothing
+        Dim nb As Integer
+        Dim entete() As String = Nothing
+        modOutils.ChargerFichier(chemin, lues, nb, entete)
+        Assert.Equal("5 E 99", entete(3))
+        Assert.Equal("Limoges", entete(2))
+        Assert.Equal(1, nb)
+
+        f.MenuFichierQuitter.PerformClick()
+        Dim xml As String = Path.Combine(sDossier, "SA_SaisieActe.xml")
+        Assert.Contains("<FichierRecent1>" & chemin & "</FichierRecent1>", File.ReadAllText(xml))
+        modDefinition.iniFic1234(0) = ""
+        modOutils.OuvrirFichierConfigurationXML()
+        Assert.Equal(chemin, modDefinition.iniFic1234(0))
+        Assert.Equal(chemin, Global.SaisieActe3.My.MyProject.Forms.frmSaisieActe.MenuFichierRecent1.Text)
+    End Sub
+
+    ' Un fichier déposé sur la fenêtre s'ouvre comme par Ouvrir
+    <Fact>
+    Public Sub GlisserDeposerOuvreLeFichier()
+        Dim f As frmSaisieActe = Demarrer()
+        Dim chemin As String = EcrireRegistre("depose.sz3")
+        Dim donnees As New DataObject(DataFormats.FileDrop, New String() {chemin})
+        Dim depot As New DragEventArgs(donnees, 0, 10, 10, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {depot})
+        Assert.True(modDefinition.BoolFichierOuvert)
+        Assert.Equal(1, modDefinition.NbFiche)
+        Assert.Equal("Limoges", Global.SaisieActe3.My.MyProject.Forms.frmEntete.txtCommune.Text)
+        Assert.True(f.MenuFichierFermer.Enabled)
+    End Sub
+
+    ' Outils > Insee : départements de PosteInsee.bin et communes du département choisi
+    <Fact>
+    Public Sub ListeInseeMontreLesCommunesDuDepartementChoisi()
+        Dim f As frmSaisieActe = Demarrer()
+        f.MenuOutilsInsee.PerformClick()
+        Dim insee As frmInsee = Global.SaisieActe3.My.MyProject.Forms.frmInsee
+        Assert.True(insee.Visible)
+        Assert.Equal(4, insee.lstDepartement.Items.Count)
+        Assert.Equal(5, insee.lstCommune.Items.Count)
+        Assert.Contains("01053", CStr(insee.lstCommune.Items(2)))
+        insee.lstDepartement.SelectedIndex = 2
+        Assert.Equal(3, insee.lstCommune.Items.Count)
+        Assert.Equal("20000  2A004  Ajaccio", CStr(insee.lstCommune.Items(0)))
     End Sub
 
 End Class
