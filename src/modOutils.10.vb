@@ -75,12 +75,12 @@ Module modOutils
                     'Select case n traite les cas par n° de champs saisi de la fiche
                     'case 0 --> ce sera le type de la fiche
 
-                    If TypeFicheEnCours = 6 Or TypeFicheEnCours = -6 Then
+                    If TypeFicheEnCours = 6 Or TypeFicheEnCours = -6 Or TypeFicheEnCours = -60 Then
                         'Feuille du recensement -> pas de type d'acte
                         Fiche(0) = "O"
                         ' Exit Select leaves the outer Select Case n, so census sheets skip both
-                        ' the act type list and the colour reset. Only 6 and -6 take this path;
-                        ' -60 reads the act type like a marriage.
+                        ' the act type list and the colour reset. -60, a contract reread after an
+                        ' outside change, keeps its "O" too.
                         Exit Select
                     End If
                     Select Case frmMariage.txtMTypeActe.SelectedIndex
