@@ -60,9 +60,9 @@ Public Class NotairesTests
         AfficheFicheNotaire2(0)
         f.txtN2TypeActe.SelectedIndex = 3
         DateActe(f.txtN2Jour, f.txtN2Mois, f.txtN2Annee, "1752")
-        Personne(f.txtN2PrenomVendeur, f.txtN2NomVendeur, "Jean", "Martin")
-        Personne(f.txtN2PrenomAcheteur, f.txtN2NomAcheteur, "Pierre", "Durand")
-        Personne(f.txtN2PrenomT1, f.txtN2NomT1, "Louis", "Petit")
+        Personne(f.txtN2PrenomVendeur, f.txtN2NomVendeur, "Jean", "MARTIN")
+        Personne(f.txtN2PrenomAcheteur, f.txtN2NomAcheteur, "Pierre", "DURAND")
+        Personne(f.txtN2PrenomT1, f.txtN2NomT1, "Louis", "PETIT")
         f.txtN2Notaire.Text = "Maître Blanc"
         f.txtN2NoteGene.Text = "ferme du Bois" & vbCrLf & "pour 300 livres"
 
@@ -74,9 +74,9 @@ Public Class NotairesTests
         RelireEtAfficher(1)
         Assert.Equal(1, NbFiche)
         Assert.Equal(3, f.txtN2TypeActe.SelectedIndex)
-        Assert.Equal("Martin", f.txtN2NomVendeur.Text)
+        Assert.Equal("MARTIN", f.txtN2NomVendeur.Text)
         Assert.Equal("Pierre", f.txtN2PrenomAcheteur.Text)
-        Assert.Equal("Petit", f.txtN2NomT1.Text)
+        Assert.Equal("PETIT", f.txtN2NomT1.Text)
         Assert.Equal("Maître Blanc", f.txtN2Notaire.Text)
         Assert.Equal("ferme du Bois" & vbCrLf & "pour 300 livres", f.txtN2NoteGene.Text)
         Assert.Equal("N23", ToutesLesFiches(1).Split(CChar(vbTab))(0))
@@ -89,9 +89,9 @@ Public Class NotairesTests
         TypeFicheEnCours = -7
         AfficheFicheNotaire3(0)
         DateActe(f.txtN3Jour, f.txtN3Mois, f.txtN3Annee, "1760")
-        Personne(f.txtN3PrenomNotaire, f.txtN3NomNotaire, "Claude", "Blanc")
-        Personne(f.txtN3PrenomPersonne1, f.txtN3NomPersonne1, "Anne", "Roux")
-        Personne(f.txtN3PrenomPersonne4, f.txtN3NomPersonne4, "Paul", "Noir")
+        Personne(f.txtN3PrenomNotaire, f.txtN3NomNotaire, "Claude", "BLANC")
+        Personne(f.txtN3PrenomPersonne1, f.txtN3NomPersonne1, "Anne", "ROUX")
+        Personne(f.txtN3PrenomPersonne4, f.txtN3NomPersonne4, "Paul", "NOIR")
         f.txtN3NotePersonne4.Text = "laboureur"
         f.txtN3NatureMinute.Text = "bail"
 
@@ -100,9 +100,9 @@ Public Class NotairesTests
 
         EffacerFormulaire(f)
         RelireEtAfficher(1)
-        Assert.Equal("Blanc", f.txtN3NomNotaire.Text)
+        Assert.Equal("BLANC", f.txtN3NomNotaire.Text)
         Assert.Equal("Anne", f.txtN3PrenomPersonne1.Text)
-        Assert.Equal("Noir", f.txtN3NomPersonne4.Text)
+        Assert.Equal("NOIR", f.txtN3NomPersonne4.Text)
         Assert.Equal("laboureur", f.txtN3NotePersonne4.Text)
         Assert.Equal("bail", f.txtN3NatureMinute.Text)
         Assert.Equal("N30", ToutesLesFiches(1).Split(CChar(vbTab))(0))
@@ -116,8 +116,9 @@ Public Class NotairesTests
         AfficheFicheNotaire1(0)
         f.txtN1TypeActe.SelectedIndex = 1
         DateActe(f.txtN1Jour, f.txtN1Mois, f.txtN1Annee, "1755")
-        Personne(f.txtN1PrenomLui, f.txtN1NomLui, "Jacques", "Morel")
-        Personne(f.txtN1PrenomBene4, f.txtN1NomBene4, "Marie", "Morel")
+        Personne(f.txtN1PrenomLui, f.txtN1NomLui, "Jacques", "MOREL")
+        Personne(f.txtN1PrenomBene1, f.txtN1NomBene1, "Louis", "MOREL")
+        Personne(f.txtN1PrenomBene4, f.txtN1NomBene4, "Marie", "MOREL")
         f.txtN1NoteBene4.Text = "sa fille"
         f.txtN1Notaire.Text = "Maître Gris"
 
@@ -139,14 +140,14 @@ Public Class NotairesTests
     Public Sub MariagesEtContratSaisisValidesEnregistresEtRelus()
         NouveauFichier("notaires_mariage")
         Dim f As frmMariage = Global.SaisieActe3.My.MyProject.Forms.frmMariage
-        SaisirMariage(f, -2, "Jean", "Martin", "Marie", "Roux", "1780")
+        SaisirMariage(f, -2, "Jean", "MARTIN", "Marie", "ROUX", "1780")
         Assert.True(ValiderFicheMariage(True))
         Assert.Equal(2, TypeFicheEnCours)
         NoFicheEnCours = NbFiche
-        SaisirMariage(f, -2, "Paul", "Noir", "Anne", "Blanc", "1781")
+        SaisirMariage(f, -2, "Paul", "NOIR", "Anne", "BLANC", "1781")
         Assert.True(ValiderFicheMariage(True))
         NoFicheEnCours = NbFiche
-        SaisirMariage(f, -6, "Luc", "Gris", "Rose", "Vert", "1782")
+        SaisirMariage(f, -6, "Luc", "GRIS", "Rose", "VERT", "1782")
         f.txtMEvaluationDate.Text = "Maître Brun"
         Assert.True(ValiderFicheMariage(True))
         Assert.Equal(6, TypeFicheEnCours)
@@ -155,7 +156,7 @@ Public Class NotairesTests
         RelireEtAfficher(2)
         Assert.Equal(3, NbFiche)
         Assert.Equal("Mariage", f.Text)
-        Assert.Equal("Noir", f.txtMNomLui.Text)
+        Assert.Equal("NOIR", f.txtMNomLui.Text)
         Assert.Equal("Anne", f.txtMPrenomElle.Text)
         RelireEtAfficher(3)
         Assert.Equal("Contrat de Mariage", f.Text)
@@ -176,10 +177,10 @@ Public Class NotairesTests
         Personne(f.txtMPrenomLui, f.txtMNomLui, pl, nl)
         Personne(f.txtMPrenomElle, f.txtMNomElle, pe, ne)
         Personne(f.txtMPrenomPereLui, f.txtMNomPereLui, "Pierre", nl)
-        Personne(f.txtMPrenomMereLui, f.txtMNomMereLui, "Jeanne", "Lebrun")
+        Personne(f.txtMPrenomMereLui, f.txtMNomMereLui, "Jeanne", "LEBRUN")
         f.txtMNoteMereLui.Text = "décédée"
         Personne(f.txtMPrenomPereElle, f.txtMNomPereElle, "Louis", ne)
-        Personne(f.txtMPrenomMereElle, f.txtMNomMereElle, "Claire", "Leroy")
+        Personne(f.txtMPrenomMereElle, f.txtMNomMereElle, "Claire", "LEROY")
         f.txtMNotePereElle.Text = "tisserand"
     End Sub
 
@@ -197,7 +198,7 @@ Public Class NotairesTests
     Public Sub SoeurDeLEpouseSaisieAvecLesParentsRecopies()
         NouveauFichier("notaires_fraterie")
         Dim f As frmMariage = Global.SaisieActe3.My.MyProject.Forms.frmMariage
-        SaisirMariage(f, -2, "Jean", "Martin", "Marie", "Roux", "1780")
+        SaisirMariage(f, -2, "Jean", "MARTIN", "Marie", "ROUX", "1780")
         Assert.True(ValiderFicheMariage(True))
         NoFicheEnCours = NbFiche
         f.Visible = True
@@ -214,15 +215,15 @@ Public Class NotairesTests
         Assert.Equal(-2, TypeFicheEnCours)
         Assert.Equal(2, NbFiche)
         Assert.True(f.Visible)
-        Assert.Equal("Roux", f.txtMNomElle.Text)
+        Assert.Equal("ROUX", f.txtMNomElle.Text)
         Assert.Equal("Louis", f.txtMPrenomPereElle.Text)
-        Assert.Equal("Leroy", f.txtMNomMereElle.Text)
+        Assert.Equal("LEROY", f.txtMNomMereElle.Text)
         Assert.Equal("tisserand", f.txtMNotePereElle.Text)
         Assert.Equal("", f.txtMNomLui.Text)
         Assert.Equal("", f.txtMPrenomPereLui.Text)
 
         f.txtMPrenomElle.Text = "Sophie"
-        Personne(f.txtMPrenomLui, f.txtMNomLui, "Yves", "Gris")
+        Personne(f.txtMPrenomLui, f.txtMNomLui, "Yves", "GRIS")
         DateActe(f.txtMJour, f.txtMMois, f.txtMAnnee, "1783")
         Assert.True(ValiderFicheMariage(True))
         RelireEtAfficher(2)
@@ -242,7 +243,7 @@ Public Class NotairesTests
         AfficheFicheNotaire2(0)
         f2.txtN2TypeActe.SelectedIndex = 0
         DateActe(f2.txtN2Jour, f2.txtN2Mois, f2.txtN2Annee, "1752")
-        Personne(f2.txtN2PrenomVendeur, f2.txtN2NomVendeur, "Jean", "Martin")
+        Personne(f2.txtN2PrenomVendeur, f2.txtN2NomVendeur, "Jean", "MARTIN")
         Assert.False(ValiderFicheNotaire2(True))
         Assert.NotEqual("", f2.ErrorProviderN2.GetError(f2.txtN2NomAcheteur))
         Assert.Equal("", f2.ErrorProviderN2.GetError(f2.txtN2NomVendeur))
@@ -255,8 +256,8 @@ Public Class NotairesTests
         TypeFicheEnCours = -7
         AfficheFicheNotaire3(0)
         DateActe(f3.txtN3Jour, f3.txtN3Mois, f3.txtN3Annee, "1760")
-        Personne(f3.txtN3PrenomNotaire, f3.txtN3NomNotaire, "Claude", "Blanc")
-        Personne(f3.txtN3PrenomPersonne2, f3.txtN3NomPersonne2, "Anne", "Roux")
+        Personne(f3.txtN3PrenomNotaire, f3.txtN3NomNotaire, "Claude", "BLANC")
+        Personne(f3.txtN3PrenomPersonne2, f3.txtN3NomPersonne2, "Anne", "ROUX")
         Assert.False(ValiderFicheNotaire3(True))
         Assert.NotEqual("", f3.ErrorProviderN3.GetError(f3.txtN3PrenomPersonne1))
         Assert.Equal("", f3.ErrorProviderN3.GetError(f3.txtN3NomNotaire))
@@ -272,7 +273,7 @@ Public Class NotairesTests
     Public Sub NotaireDuContratRepriseSeulementPourUnContrat()
         NouveauFichier("notaires_champ44")
         Dim f As frmMariage = Global.SaisieActe3.My.MyProject.Forms.frmMariage
-        SaisirMariage(f, -6, "Luc", "Gris", "Rose", "Vert", "1782")
+        SaisirMariage(f, -6, "Luc", "GRIS", "Rose", "VERT", "1782")
         f.txtMEvaluationDate.Text = "Maître Brun"
         Assert.True(ValiderFicheMariage(True))
         Assert.Equal("Maître Brun", ToutesLesFiches(1).Split(CChar(vbTab))(44))
@@ -286,7 +287,7 @@ Public Class NotairesTests
         Assert.Equal("Nom du notaire", f.Label4M.Text)
         Assert.Equal("contrat de mariage", f.txtMNatureMinute.Text)
 
-        RemplirMariage(f, "Max", "Bleu", "Eve", "Rouge", "1782")
+        RemplirMariage(f, "Max", "BLEU", "Eve", "ROUGE", "1782")
         Assert.True(ValiderFicheMariage(False))
         NoFicheEnCours = NbFiche
         TypeFicheEnCours = -2
@@ -304,11 +305,11 @@ Public Class NotairesTests
     Public Sub FichesModifieesHorsProgrammeValidees()
         NouveauFichier("notaires_moins20")
         Dim f As frmMariage = Global.SaisieActe3.My.MyProject.Forms.frmMariage
-        SaisirMariage(f, -2, "Jean", "Martin", "Marie", "Roux", "1780")
+        SaisirMariage(f, -2, "Jean", "MARTIN", "Marie", "ROUX", "1780")
         f.txtMTypeActe.SelectedIndex = 2
         Assert.True(ValiderFicheMariage(True))
         NoFicheEnCours = NbFiche
-        SaisirMariage(f, -6, "Luc", "Gris", "Rose", "Vert", "1782")
+        SaisirMariage(f, -6, "Luc", "GRIS", "Rose", "VERT", "1782")
         Assert.True(ValiderFicheMariage(True))
         Dim relues() As String = Nothing
         Dim nb As Integer
