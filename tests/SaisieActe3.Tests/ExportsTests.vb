@@ -101,27 +101,27 @@ Public Class ExportsTests
                 b = Fiche50(0, "MPF", 1, "03", 2, "09", 3, "1914", 4, "Paul", 5, "PAOLI", 35, "M", 48, "False", 49, INSEE)
             Case 4
                 procExport = "Exporter_SA_Mariage" : procImport = "Importer_SA_Mariage" : typeImport = 6 : nbChamps = 48
-                a = Fiche50(0, "O", 1, "10", 2, "06", 3, "1821", 4, "Jean", 5, "MARTIN", 12, "Rose", 13, "PAOLI", 41, "Note", 48, "False", 49, INSEE)
-                b = Fiche50(0, "O", 1, "11", 2, "07", 3, "1822", 4, "Louis", 5, "SANTONI", 12, "Julie", 13, "NEGRONI", 48, "False", 49, INSEE)
+                a = Fiche50(0, "O", 1, "10", 2, "06", 3, "1821", 4, "Jean", 5, "MARTIN", 12, "Rose", 13, "PAOLI", 41, "Note", 42, "contrat de mariage", 48, "False", 49, INSEE)
+                b = Fiche50(0, "O", 1, "11", 2, "07", 3, "1822", 4, "Louis", 5, "SANTONI", 12, "Julie", 13, "NEGRONI", 42, "contrat de mariage", 48, "False", 49, INSEE)
             Case 5
                 procExport = "Exporter_SA_Recensement" : procImport = "Importer_SA_Recensement" : typeImport = 8 : nbChamps = 11
-                a = Fiche50(0, "Re", 3, "1836", 22, "Ajaccio", 23, "1", 24, "2", 4, "Jean", 5, "MARTIN", 48, "False", 49, INSEE)
-                b = Fiche50(0, "Re", 3, "1836", 22, "Ajaccio", 23, "3", 24, "4", 4, "Rose", 5, "PAOLI", 48, "False", 49, INSEE)
+                a = Fiche50(0, "Re", 3, "1836", 22, "Ajaccio", 23, "1", 24, "2", 25, "1", 4, "Jean", 5, "MARTIN", 48, "False", 49, INSEE)
+                b = Fiche50(0, "Re", 3, "1836", 22, "Ajaccio", 23, "3", 24, "4", 25, "2", 4, "Rose", 5, "PAOLI", 48, "False", 49, INSEE)
             Case 6
                 procExport = "Exporter_SA_ControleActe" : procImport = "Importer_SA_ControleActe" : typeImport = 7 : nbChamps = 25
                 a = Fiche50(0, "N30", 1, "10", 2, "06", 3, "1821", 4, "Jean", 5, "MARTIN", 6, "Paul", 7, "PAOLI", 41, "Note", 48, "False", 49, INSEE)
                 b = Fiche50(0, "N30", 1, "11", 2, "07", 3, "1822", 4, "Louis", 5, "SANTONI", 6, "Luc", 7, "LUCIANI", 48, "False", 49, INSEE)
             Case 7
                 procExport = "Exporter_SA_ActePartage" : procImport = "Importer_SA_ActePartage" : typeImport = 4 : nbChamps = 38
-                a = Fiche50(0, "N10", 1, "10", 2, "06", 3, "1821", 4, "Jean", 5, "MARTIN", 41, "Note", 48, "False", 49, INSEE)
-                b = Fiche50(0, "N11", 1, "11", 2, "07", 3, "1822", 4, "Louis", 5, "SANTONI", 48, "False", 49, INSEE)
+                a = Fiche50(0, "N10", 1, "10", 2, "06", 3, "1821", 4, "Jean", 5, "MARTIN", 12, "Paul", 13, "PAOLI", 41, "Note", 48, "False", 49, INSEE)
+                b = Fiche50(0, "N11", 1, "11", 2, "07", 3, "1822", 4, "Louis", 5, "SANTONI", 12, "Luc", 13, "LUCIANI", 48, "False", 49, INSEE)
             Case Else
                 procExport = "Exporter_SA_DiversNotaire" : procImport = "Importer_SA_DiversNotaire" : typeImport = 5 : nbChamps = 29
-                a = Fiche50(0, "N20", 1, "10", 2, "06", 3, "1821", 4, "Jean", 5, "MARTIN", 41, "Note", 48, "False", 49, INSEE)
-                b = Fiche50(0, "N24", 1, "11", 2, "07", 3, "1822", 4, "Louis", 5, "SANTONI", 48, "False", 49, INSEE)
+                a = Fiche50(0, "N20", 1, "10", 2, "06", 3, "1821", 4, "Jean", 5, "MARTIN", 12, "Paul", 13, "PAOLI", 41, "Note", 48, "False", 49, INSEE)
+                b = Fiche50(0, "N24", 1, "11", 2, "07", 3, "1822", 4, "Louis", 5, "SANTONI", 12, "Luc", 13, "LUCIANI", 48, "False", 49, INSEE)
         End Select
         ' Une fiche d'un autre type n'est pas exportée.
-        PreparerFichier(a, Fiche50(0, "Z", 1, "01", 2, "01", 3, "1800"), b)
+        PreparerFichier(a, Fiche50(0, If(cas = 3, "B", "D"), 1, "01", 2, "01", 3, "1800"), b)
         Dim fichier As String = Path.GetTempFileName()
         Dim sw As New StreamWriter(fichier, False, Encoding.UTF8)
         Dim args As New List(Of Object) From {sw}
