@@ -52,10 +52,11 @@ Partial Module modExportImport
 
         ' A non-numeric month goes through CalculerDateGregorienne. The Jour-Mois-Annee text is
         ' then stored in Fiche(44), replacing what it held, so it appears below in "Information
-        ' sur la date".
+        ' sur la date", and the DATE line takes the Gregorian date when the date converts.
         If Not IsNumeric(Mois) Then
             CalculerDateGregorienne(Jour, Mois, Annee, J, M, A)
             Fiche(44) = Jour & "-" & Mois & "-" & Annee
+            If M > 0 Then Jour = Format(J, "00") : Mois = MoisGreg(M - 1) : Annee = A.ToString
         Else
             ' Day and year must be base-10 integer text within Int16, or Convert.ToInt16 throws.
             ' The day is re-padded, so "5" and "005" both become "05".
@@ -238,6 +239,7 @@ Partial Module modExportImport
         If Not IsNumeric(Mois) Then
             CalculerDateGregorienne(Jour, Mois, Annee, J, M, A)
             Fiche(44) = Jour & "-" & Mois & "-" & Annee
+            If M > 0 Then Jour = Format(J, "00") : Mois = MoisGreg(M - 1) : Annee = A.ToString
         Else
             J = Convert.ToInt16(Jour, 10)
             Jour = J.ToString

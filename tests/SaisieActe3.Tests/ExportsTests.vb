@@ -247,12 +247,14 @@ Public Class ExportsTests
     <Fact>
     Public Sub ExportGedcom_Familles()
         Dim g() As String = Gedcom(Fiche50(0, "M", 1, "10", 2, "06", 3, "1821", 4, "Jean", 5, "MARTIN", 12, "Rose", 13, "PAOLI"),
-                                   Fiche50(0, "M", 1, "11", 2, "07", 3, "1822", 4, "Louis", 5, "SANTONI", 12, "Julie", 13, "NEGRONI"))
+                                   Fiche50(0, "M", 1, "10", 2, "FLOR", 3, "05", 4, "Louis", 5, "SANTONI", 12, "Julie", 13, "NEGRONI"))
         Assert.Equal({"0 @I1@ INDI", "1 NAME Jean/MARTIN/", "1 SEX M", "1 FAMS @F1@",
                       "0 @I2@ INDI", "1 NAME Rose/PAOLI/", "1 SEX F", "1 FAMS @F1@",
                       "0 @F1@ FAM", "1 HUSB @I1@", "1 WIFE @I2@", "1 MARR", "2 DATE 10 JUN 1821"}, g.Take(13).ToArray())
         Dim i As Integer = Array.IndexOf(g, "0 @F2@ FAM")
-        Assert.Equal({"1 HUSB @I3@", "1 WIFE @I4@"}, g.Skip(i + 1).Take(2).ToArray())
+        ' Date républicaine : la date grégorienne, la date d'origine en note.
+        Assert.Equal({"1 HUSB @I3@", "1 WIFE @I4@", "1 MARR", "2 DATE 29 APR 1797"}, g.Skip(i + 1).Take(4).ToArray())
+        Assert.Contains("3 CONT Information sur la date : 10-FLOR-05 ", g)
         Assert.Contains("2 NOTE Mariage de Louis SANTONI et Julie NEGRONI", g)
     End Sub
 
