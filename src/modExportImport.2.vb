@@ -309,7 +309,7 @@ Partial Module modExportImport
         ficheSA(12) = sChamps(6)
         ficheSA(6) = sChamps(7)
         ficheSA(14) = sChamps(8)
-        ficheSA(10) = sChamps(9)
+        ficheSA(13) = sChamps(9)
         ficheSA(37) = sChamps(10)
         ficheSA(41) = sChamps(11)
 
