@@ -24,8 +24,8 @@ Partial Class frmFraterie
         '
         Me.lblFExplication.Location = New System.Drawing.Point(12, 9)
         Me.lblFExplication.Name = "lblFExplication"
-        Me.lblFExplication.Size = New System.Drawing.Size(330, 44)
-        Me.lblFExplication.Text = "La fiche en cours est validée. Une nouvelle fiche va être créée à la suite," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "avec les parents de cette fiche déjà remplis."
+        Me.lblFExplication.Size = New System.Drawing.Size(380, 44)
+        Me.lblFExplication.Text = "Une nouvelle fiche va être créée à la suite, avec" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "les parents de la fiche validée déjà remplis."
         '
         'grpFChoix
         '
@@ -35,7 +35,7 @@ Partial Class frmFraterie
         Me.grpFChoix.Controls.Add(Me.rbFSoeurElle)
         Me.grpFChoix.Location = New System.Drawing.Point(12, 56)
         Me.grpFChoix.Name = "grpFChoix"
-        Me.grpFChoix.Size = New System.Drawing.Size(330, 120)
+        Me.grpFChoix.Size = New System.Drawing.Size(380, 124)
         Me.grpFChoix.TabIndex = 0
         Me.grpFChoix.TabStop = False
         Me.grpFChoix.Text = "Nouvelle fiche pour"
@@ -77,7 +77,7 @@ Partial Class frmFraterie
         'btnFValider
         '
         Me.btnFValider.BackColor = System.Drawing.Color.Silver
-        Me.btnFValider.Location = New System.Drawing.Point(60, 186)
+        Me.btnFValider.Location = New System.Drawing.Point(70, 196)
         Me.btnFValider.Name = "btnFValider"
         Me.btnFValider.Size = New System.Drawing.Size(102, 26)
         Me.btnFValider.TabIndex = 1
@@ -88,7 +88,7 @@ Partial Class frmFraterie
         'btnFAnnuler
         '
         Me.btnFAnnuler.BackColor = System.Drawing.Color.Silver
-        Me.btnFAnnuler.Location = New System.Drawing.Point(192, 186)
+        Me.btnFAnnuler.Location = New System.Drawing.Point(222, 196)
         Me.btnFAnnuler.Name = "btnFAnnuler"
         Me.btnFAnnuler.Size = New System.Drawing.Size(102, 26)
         Me.btnFAnnuler.TabIndex = 2
@@ -102,7 +102,7 @@ Partial Class frmFraterie
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnFAnnuler
-        Me.ClientSize = New System.Drawing.Size(354, 224)
+        Me.ClientSize = New System.Drawing.Size(404, 250)
         Me.Controls.Add(Me.lblFExplication)
         Me.Controls.Add(Me.grpFChoix)
         Me.Controls.Add(Me.btnFValider)

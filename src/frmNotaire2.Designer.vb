@@ -340,6 +340,7 @@ Partial Class frmNotaire2
         '
         Me.GroupBox1N2.Location = New System.Drawing.Point(3, 164)
         Me.GroupBox1N2.Size = New System.Drawing.Size(760, 54)
+        Me.GroupBox1N2.TabIndex = 10
         Me.GroupBox1N2.TabStop = False
         Me.GroupBox1N2.Text = "VENDEUR(S)"
         Me.GroupBox1N2.Name = "GroupBox1N2"
@@ -373,7 +374,7 @@ Partial Class frmNotaire2
         Me.txtN2PrenomVendeur.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2PrenomVendeur.Location = New System.Drawing.Point(94, 21)
         Me.txtN2PrenomVendeur.Size = New System.Drawing.Size(182, 20)
-        Me.txtN2PrenomVendeur.TabIndex = 10
+        Me.txtN2PrenomVendeur.TabIndex = 11
         Me.txtN2PrenomVendeur.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2PrenomVendeur.Name = "txtN2PrenomVendeur"
         Me.ToolTip1.SetToolTip(Me.txtN2PrenomVendeur, "Entrer le ou les prénoms du vendeur (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -384,7 +385,7 @@ Partial Class frmNotaire2
         Me.txtN2NomVendeur.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NomVendeur.Location = New System.Drawing.Point(282, 21)
         Me.txtN2NomVendeur.Size = New System.Drawing.Size(130, 20)
-        Me.txtN2NomVendeur.TabIndex = 11
+        Me.txtN2NomVendeur.TabIndex = 12
         Me.txtN2NomVendeur.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NomVendeur.Name = "txtN2NomVendeur"
         Me.ToolTip1.SetToolTip(Me.txtN2NomVendeur, "Entrer le patronyme du vendeur (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -395,7 +396,7 @@ Partial Class frmNotaire2
         Me.txtN2NoteVendeur.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NoteVendeur.Location = New System.Drawing.Point(418, 21)
         Me.txtN2NoteVendeur.Size = New System.Drawing.Size(335, 20)
-        Me.txtN2NoteVendeur.TabIndex = 12
+        Me.txtN2NoteVendeur.TabIndex = 13
         Me.txtN2NoteVendeur.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NoteVendeur.Name = "txtN2NoteVendeur"
         Me.ToolTip1.SetToolTip(Me.txtN2NoteVendeur, "Entrer des renseignements sur le vendeur." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -405,6 +406,7 @@ Partial Class frmNotaire2
         '
         Me.GroupBox2N2.Location = New System.Drawing.Point(3, 220)
         Me.GroupBox2N2.Size = New System.Drawing.Size(760, 54)
+        Me.GroupBox2N2.TabIndex = 14
         Me.GroupBox2N2.TabStop = False
         Me.GroupBox2N2.Text = "ACHETEUR(S)"
         Me.GroupBox2N2.Name = "GroupBox2N2"
@@ -438,7 +440,7 @@ Partial Class frmNotaire2
         Me.txtN2PrenomAcheteur.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2PrenomAcheteur.Location = New System.Drawing.Point(94, 21)
         Me.txtN2PrenomAcheteur.Size = New System.Drawing.Size(182, 20)
-        Me.txtN2PrenomAcheteur.TabIndex = 13
+        Me.txtN2PrenomAcheteur.TabIndex = 15
         Me.txtN2PrenomAcheteur.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2PrenomAcheteur.Name = "txtN2PrenomAcheteur"
         Me.ToolTip1.SetToolTip(Me.txtN2PrenomAcheteur, "Entrer le ou les prénoms de l'acheteur (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -449,7 +451,7 @@ Partial Class frmNotaire2
         Me.txtN2NomAcheteur.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NomAcheteur.Location = New System.Drawing.Point(282, 21)
         Me.txtN2NomAcheteur.Size = New System.Drawing.Size(130, 20)
-        Me.txtN2NomAcheteur.TabIndex = 14
+        Me.txtN2NomAcheteur.TabIndex = 16
         Me.txtN2NomAcheteur.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NomAcheteur.Name = "txtN2NomAcheteur"
         Me.ToolTip1.SetToolTip(Me.txtN2NomAcheteur, "Entrer le patronyme de l'acheteur (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -460,7 +462,7 @@ Partial Class frmNotaire2
         Me.txtN2NoteAcheteur.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NoteAcheteur.Location = New System.Drawing.Point(418, 21)
         Me.txtN2NoteAcheteur.Size = New System.Drawing.Size(335, 20)
-        Me.txtN2NoteAcheteur.TabIndex = 15
+        Me.txtN2NoteAcheteur.TabIndex = 17
         Me.txtN2NoteAcheteur.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NoteAcheteur.Name = "txtN2NoteAcheteur"
         Me.ToolTip1.SetToolTip(Me.txtN2NoteAcheteur, "Entrer des renseignements sur l'acheteur." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -470,6 +472,7 @@ Partial Class frmNotaire2
         '
         Me.GroupBox3N2.Location = New System.Drawing.Point(3, 276)
         Me.GroupBox3N2.Size = New System.Drawing.Size(760, 126)
+        Me.GroupBox3N2.TabIndex = 18
         Me.GroupBox3N2.TabStop = False
         Me.GroupBox3N2.Text = "TEMOINS"
         Me.GroupBox3N2.Name = "GroupBox3N2"
@@ -511,7 +514,7 @@ Partial Class frmNotaire2
         Me.txtN2PrenomT1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2PrenomT1.Location = New System.Drawing.Point(94, 21)
         Me.txtN2PrenomT1.Size = New System.Drawing.Size(182, 20)
-        Me.txtN2PrenomT1.TabIndex = 16
+        Me.txtN2PrenomT1.TabIndex = 19
         Me.txtN2PrenomT1.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2PrenomT1.Name = "txtN2PrenomT1"
         Me.ToolTip1.SetToolTip(Me.txtN2PrenomT1, "Entrer le ou les prénoms du témoin 1 (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -522,7 +525,7 @@ Partial Class frmNotaire2
         Me.txtN2NomT1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NomT1.Location = New System.Drawing.Point(282, 21)
         Me.txtN2NomT1.Size = New System.Drawing.Size(130, 20)
-        Me.txtN2NomT1.TabIndex = 17
+        Me.txtN2NomT1.TabIndex = 20
         Me.txtN2NomT1.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NomT1.Name = "txtN2NomT1"
         Me.ToolTip1.SetToolTip(Me.txtN2NomT1, "Entrer le patronyme du témoin 1 (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -533,7 +536,7 @@ Partial Class frmNotaire2
         Me.txtN2NoteT1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NoteT1.Location = New System.Drawing.Point(418, 21)
         Me.txtN2NoteT1.Size = New System.Drawing.Size(335, 20)
-        Me.txtN2NoteT1.TabIndex = 18
+        Me.txtN2NoteT1.TabIndex = 21
         Me.txtN2NoteT1.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NoteT1.Name = "txtN2NoteT1"
         Me.ToolTip1.SetToolTip(Me.txtN2NoteT1, "Entrer des renseignements sur le témoin 1." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -552,7 +555,7 @@ Partial Class frmNotaire2
         Me.txtN2PrenomT2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2PrenomT2.Location = New System.Drawing.Point(94, 45)
         Me.txtN2PrenomT2.Size = New System.Drawing.Size(182, 20)
-        Me.txtN2PrenomT2.TabIndex = 19
+        Me.txtN2PrenomT2.TabIndex = 22
         Me.txtN2PrenomT2.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2PrenomT2.Name = "txtN2PrenomT2"
         Me.ToolTip1.SetToolTip(Me.txtN2PrenomT2, "Entrer le ou les prénoms du témoin 2 (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -563,7 +566,7 @@ Partial Class frmNotaire2
         Me.txtN2NomT2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NomT2.Location = New System.Drawing.Point(282, 45)
         Me.txtN2NomT2.Size = New System.Drawing.Size(130, 20)
-        Me.txtN2NomT2.TabIndex = 20
+        Me.txtN2NomT2.TabIndex = 23
         Me.txtN2NomT2.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NomT2.Name = "txtN2NomT2"
         Me.ToolTip1.SetToolTip(Me.txtN2NomT2, "Entrer le patronyme du témoin 2 (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -574,7 +577,7 @@ Partial Class frmNotaire2
         Me.txtN2NoteT2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NoteT2.Location = New System.Drawing.Point(418, 45)
         Me.txtN2NoteT2.Size = New System.Drawing.Size(335, 20)
-        Me.txtN2NoteT2.TabIndex = 21
+        Me.txtN2NoteT2.TabIndex = 24
         Me.txtN2NoteT2.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NoteT2.Name = "txtN2NoteT2"
         Me.ToolTip1.SetToolTip(Me.txtN2NoteT2, "Entrer des renseignements sur le témoin 2." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -593,7 +596,7 @@ Partial Class frmNotaire2
         Me.txtN2PrenomT3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2PrenomT3.Location = New System.Drawing.Point(94, 69)
         Me.txtN2PrenomT3.Size = New System.Drawing.Size(182, 20)
-        Me.txtN2PrenomT3.TabIndex = 22
+        Me.txtN2PrenomT3.TabIndex = 25
         Me.txtN2PrenomT3.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2PrenomT3.Name = "txtN2PrenomT3"
         Me.ToolTip1.SetToolTip(Me.txtN2PrenomT3, "Entrer le ou les prénoms du témoin 3 (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -604,7 +607,7 @@ Partial Class frmNotaire2
         Me.txtN2NomT3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NomT3.Location = New System.Drawing.Point(282, 69)
         Me.txtN2NomT3.Size = New System.Drawing.Size(130, 20)
-        Me.txtN2NomT3.TabIndex = 23
+        Me.txtN2NomT3.TabIndex = 26
         Me.txtN2NomT3.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NomT3.Name = "txtN2NomT3"
         Me.ToolTip1.SetToolTip(Me.txtN2NomT3, "Entrer le patronyme du témoin 3 (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -615,7 +618,7 @@ Partial Class frmNotaire2
         Me.txtN2NoteT3.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NoteT3.Location = New System.Drawing.Point(418, 69)
         Me.txtN2NoteT3.Size = New System.Drawing.Size(335, 20)
-        Me.txtN2NoteT3.TabIndex = 24
+        Me.txtN2NoteT3.TabIndex = 27
         Me.txtN2NoteT3.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NoteT3.Name = "txtN2NoteT3"
         Me.ToolTip1.SetToolTip(Me.txtN2NoteT3, "Entrer des renseignements sur le témoin 3." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -634,7 +637,7 @@ Partial Class frmNotaire2
         Me.txtN2PrenomT4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2PrenomT4.Location = New System.Drawing.Point(94, 93)
         Me.txtN2PrenomT4.Size = New System.Drawing.Size(182, 20)
-        Me.txtN2PrenomT4.TabIndex = 25
+        Me.txtN2PrenomT4.TabIndex = 28
         Me.txtN2PrenomT4.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2PrenomT4.Name = "txtN2PrenomT4"
         Me.ToolTip1.SetToolTip(Me.txtN2PrenomT4, "Entrer le ou les prénoms du témoin 4 (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -645,7 +648,7 @@ Partial Class frmNotaire2
         Me.txtN2NomT4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NomT4.Location = New System.Drawing.Point(282, 93)
         Me.txtN2NomT4.Size = New System.Drawing.Size(130, 20)
-        Me.txtN2NomT4.TabIndex = 26
+        Me.txtN2NomT4.TabIndex = 29
         Me.txtN2NomT4.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NomT4.Name = "txtN2NomT4"
         Me.ToolTip1.SetToolTip(Me.txtN2NomT4, "Entrer le patronyme du témoin 4 (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -656,7 +659,7 @@ Partial Class frmNotaire2
         Me.txtN2NoteT4.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NoteT4.Location = New System.Drawing.Point(418, 93)
         Me.txtN2NoteT4.Size = New System.Drawing.Size(335, 20)
-        Me.txtN2NoteT4.TabIndex = 27
+        Me.txtN2NoteT4.TabIndex = 30
         Me.txtN2NoteT4.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NoteT4.Name = "txtN2NoteT4"
         Me.ToolTip1.SetToolTip(Me.txtN2NoteT4, "Entrer des renseignements sur le témoin 4." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -674,7 +677,7 @@ Partial Class frmNotaire2
         Me.txtN2NoteGene.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN2NoteGene.Location = New System.Drawing.Point(16, 419)
         Me.txtN2NoteGene.Size = New System.Drawing.Size(742, 20)
-        Me.txtN2NoteGene.TabIndex = 28
+        Me.txtN2NoteGene.TabIndex = 31
         Me.txtN2NoteGene.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN2NoteGene.Multiline = True
         Me.txtN2NoteGene.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
@@ -686,7 +689,7 @@ Partial Class frmNotaire2
         '
         Me.chkSouvenir.AutoSize = True
         Me.chkSouvenir.Location = New System.Drawing.Point(16, 492)
-        Me.chkSouvenir.TabIndex = 29
+        Me.chkSouvenir.TabIndex = 32
         Me.chkSouvenir.Text = "Se souvenir de cette fiche"
         Me.chkSouvenir.Name = "chkSouvenir"
         Me.ToolTip1.SetToolTip(Me.chkSouvenir, "Si cette case est cochée, cette fiche pourra être " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "retrouvée facilement avec la recherche de fiche.")
@@ -696,7 +699,7 @@ Partial Class frmNotaire2
         Me.btnN2NouvelleFiche.BackColor = System.Drawing.Color.Silver
         Me.btnN2NouvelleFiche.Location = New System.Drawing.Point(208, 487)
         Me.btnN2NouvelleFiche.Size = New System.Drawing.Size(102, 26)
-        Me.btnN2NouvelleFiche.TabIndex = 30
+        Me.btnN2NouvelleFiche.TabIndex = 33
         Me.btnN2NouvelleFiche.Text = "Nouvelle fiche"
         Me.btnN2NouvelleFiche.UseVisualStyleBackColor = False
         Me.btnN2NouvelleFiche.Name = "btnN2NouvelleFiche"
@@ -707,7 +710,7 @@ Partial Class frmNotaire2
         Me.btnN2ValiderFiche.BackColor = System.Drawing.Color.Silver
         Me.btnN2ValiderFiche.Location = New System.Drawing.Point(352, 487)
         Me.btnN2ValiderFiche.Size = New System.Drawing.Size(102, 26)
-        Me.btnN2ValiderFiche.TabIndex = 31
+        Me.btnN2ValiderFiche.TabIndex = 34
         Me.btnN2ValiderFiche.Text = "Valider cette fiche"
         Me.btnN2ValiderFiche.UseVisualStyleBackColor = False
         Me.btnN2ValiderFiche.Name = "btnN2ValiderFiche"
@@ -718,7 +721,7 @@ Partial Class frmNotaire2
         Me.btnN2SupprimerFiche.BackColor = System.Drawing.Color.Silver
         Me.btnN2SupprimerFiche.Location = New System.Drawing.Point(496, 487)
         Me.btnN2SupprimerFiche.Size = New System.Drawing.Size(116, 26)
-        Me.btnN2SupprimerFiche.TabIndex = 32
+        Me.btnN2SupprimerFiche.TabIndex = 35
         Me.btnN2SupprimerFiche.Text = "Supprimer cette fiche"
         Me.btnN2SupprimerFiche.UseVisualStyleBackColor = False
         Me.btnN2SupprimerFiche.Name = "btnN2SupprimerFiche"
@@ -729,7 +732,7 @@ Partial Class frmNotaire2
         Me.btnN2InsererFiche.BackColor = System.Drawing.Color.Silver
         Me.btnN2InsererFiche.Location = New System.Drawing.Point(654, 487)
         Me.btnN2InsererFiche.Size = New System.Drawing.Size(102, 26)
-        Me.btnN2InsererFiche.TabIndex = 33
+        Me.btnN2InsererFiche.TabIndex = 36
         Me.btnN2InsererFiche.Text = "Insérer une fiche"
         Me.btnN2InsererFiche.UseVisualStyleBackColor = False
         Me.btnN2InsererFiche.Name = "btnN2InsererFiche"

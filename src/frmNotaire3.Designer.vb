@@ -293,6 +293,7 @@ Partial Class frmNotaire3
         '
         Me.GroupBox1N3.Location = New System.Drawing.Point(3, 164)
         Me.GroupBox1N3.Size = New System.Drawing.Size(760, 54)
+        Me.GroupBox1N3.TabIndex = 8
         Me.GroupBox1N3.TabStop = False
         Me.GroupBox1N3.Text = "NOTAIRE"
         Me.GroupBox1N3.Name = "GroupBox1N3"
@@ -326,7 +327,7 @@ Partial Class frmNotaire3
         Me.txtN3PrenomNotaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3PrenomNotaire.Location = New System.Drawing.Point(94, 21)
         Me.txtN3PrenomNotaire.Size = New System.Drawing.Size(182, 20)
-        Me.txtN3PrenomNotaire.TabIndex = 8
+        Me.txtN3PrenomNotaire.TabIndex = 9
         Me.txtN3PrenomNotaire.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3PrenomNotaire.Name = "txtN3PrenomNotaire"
         Me.ToolTip1.SetToolTip(Me.txtN3PrenomNotaire, "Entrer le ou les prénoms du notaire (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -337,7 +338,7 @@ Partial Class frmNotaire3
         Me.txtN3NomNotaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NomNotaire.Location = New System.Drawing.Point(282, 21)
         Me.txtN3NomNotaire.Size = New System.Drawing.Size(130, 20)
-        Me.txtN3NomNotaire.TabIndex = 9
+        Me.txtN3NomNotaire.TabIndex = 10
         Me.txtN3NomNotaire.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NomNotaire.Name = "txtN3NomNotaire"
         Me.ToolTip1.SetToolTip(Me.txtN3NomNotaire, "Entrer le patronyme du notaire (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -348,7 +349,7 @@ Partial Class frmNotaire3
         Me.txtN3NoteNotaire.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NoteNotaire.Location = New System.Drawing.Point(418, 21)
         Me.txtN3NoteNotaire.Size = New System.Drawing.Size(335, 20)
-        Me.txtN3NoteNotaire.TabIndex = 10
+        Me.txtN3NoteNotaire.TabIndex = 11
         Me.txtN3NoteNotaire.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NoteNotaire.Name = "txtN3NoteNotaire"
         Me.ToolTip1.SetToolTip(Me.txtN3NoteNotaire, "Entrer des renseignements sur le notaire." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -358,6 +359,7 @@ Partial Class frmNotaire3
         '
         Me.GroupBox2N3.Location = New System.Drawing.Point(3, 220)
         Me.GroupBox2N3.Size = New System.Drawing.Size(760, 126)
+        Me.GroupBox2N3.TabIndex = 12
         Me.GroupBox2N3.TabStop = False
         Me.GroupBox2N3.Text = "PERSONNES"
         Me.GroupBox2N3.Name = "GroupBox2N3"
@@ -399,7 +401,7 @@ Partial Class frmNotaire3
         Me.txtN3PrenomPersonne1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3PrenomPersonne1.Location = New System.Drawing.Point(94, 21)
         Me.txtN3PrenomPersonne1.Size = New System.Drawing.Size(182, 20)
-        Me.txtN3PrenomPersonne1.TabIndex = 11
+        Me.txtN3PrenomPersonne1.TabIndex = 13
         Me.txtN3PrenomPersonne1.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3PrenomPersonne1.Name = "txtN3PrenomPersonne1"
         Me.ToolTip1.SetToolTip(Me.txtN3PrenomPersonne1, "Entrer le ou les prénoms de la personne 1 (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -410,7 +412,7 @@ Partial Class frmNotaire3
         Me.txtN3NomPersonne1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NomPersonne1.Location = New System.Drawing.Point(282, 21)
         Me.txtN3NomPersonne1.Size = New System.Drawing.Size(130, 20)
-        Me.txtN3NomPersonne1.TabIndex = 12
+        Me.txtN3NomPersonne1.TabIndex = 14
         Me.txtN3NomPersonne1.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NomPersonne1.Name = "txtN3NomPersonne1"
         Me.ToolTip1.SetToolTip(Me.txtN3NomPersonne1, "Entrer le patronyme de la personne 1 (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -421,7 +423,7 @@ Partial Class frmNotaire3
         Me.txtN3NotePersonne1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NotePersonne1.Location = New System.Drawing.Point(418, 21)
         Me.txtN3NotePersonne1.Size = New System.Drawing.Size(335, 20)
-        Me.txtN3NotePersonne1.TabIndex = 13
+        Me.txtN3NotePersonne1.TabIndex = 15
         Me.txtN3NotePersonne1.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NotePersonne1.Name = "txtN3NotePersonne1"
         Me.ToolTip1.SetToolTip(Me.txtN3NotePersonne1, "Entrer des renseignements sur la personne 1." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -440,7 +442,7 @@ Partial Class frmNotaire3
         Me.txtN3PrenomPersonne2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3PrenomPersonne2.Location = New System.Drawing.Point(94, 45)
         Me.txtN3PrenomPersonne2.Size = New System.Drawing.Size(182, 20)
-        Me.txtN3PrenomPersonne2.TabIndex = 14
+        Me.txtN3PrenomPersonne2.TabIndex = 16
         Me.txtN3PrenomPersonne2.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3PrenomPersonne2.Name = "txtN3PrenomPersonne2"
         Me.ToolTip1.SetToolTip(Me.txtN3PrenomPersonne2, "Entrer le ou les prénoms de la personne 2 (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -451,7 +453,7 @@ Partial Class frmNotaire3
         Me.txtN3NomPersonne2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NomPersonne2.Location = New System.Drawing.Point(282, 45)
         Me.txtN3NomPersonne2.Size = New System.Drawing.Size(130, 20)
-        Me.txtN3NomPersonne2.TabIndex = 15
+        Me.txtN3NomPersonne2.TabIndex = 17
         Me.txtN3NomPersonne2.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NomPersonne2.Name = "txtN3NomPersonne2"
         Me.ToolTip1.SetToolTip(Me.txtN3NomPersonne2, "Entrer le patronyme de la personne 2 (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -462,7 +464,7 @@ Partial Class frmNotaire3
         Me.txtN3NotePersonne2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NotePersonne2.Location = New System.Drawing.Point(418, 45)
         Me.txtN3NotePersonne2.Size = New System.Drawing.Size(335, 20)
-        Me.txtN3NotePersonne2.TabIndex = 16
+        Me.txtN3NotePersonne2.TabIndex = 18
         Me.txtN3NotePersonne2.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NotePersonne2.Name = "txtN3NotePersonne2"
         Me.ToolTip1.SetToolTip(Me.txtN3NotePersonne2, "Entrer des renseignements sur la personne 2." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -481,7 +483,7 @@ Partial Class frmNotaire3
         Me.txtN3PrenomPersonne3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3PrenomPersonne3.Location = New System.Drawing.Point(94, 69)
         Me.txtN3PrenomPersonne3.Size = New System.Drawing.Size(182, 20)
-        Me.txtN3PrenomPersonne3.TabIndex = 17
+        Me.txtN3PrenomPersonne3.TabIndex = 19
         Me.txtN3PrenomPersonne3.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3PrenomPersonne3.Name = "txtN3PrenomPersonne3"
         Me.ToolTip1.SetToolTip(Me.txtN3PrenomPersonne3, "Entrer le ou les prénoms de la personne 3 (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -492,7 +494,7 @@ Partial Class frmNotaire3
         Me.txtN3NomPersonne3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NomPersonne3.Location = New System.Drawing.Point(282, 69)
         Me.txtN3NomPersonne3.Size = New System.Drawing.Size(130, 20)
-        Me.txtN3NomPersonne3.TabIndex = 18
+        Me.txtN3NomPersonne3.TabIndex = 20
         Me.txtN3NomPersonne3.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NomPersonne3.Name = "txtN3NomPersonne3"
         Me.ToolTip1.SetToolTip(Me.txtN3NomPersonne3, "Entrer le patronyme de la personne 3 (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -503,7 +505,7 @@ Partial Class frmNotaire3
         Me.txtN3NotePersonne3.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NotePersonne3.Location = New System.Drawing.Point(418, 69)
         Me.txtN3NotePersonne3.Size = New System.Drawing.Size(335, 20)
-        Me.txtN3NotePersonne3.TabIndex = 19
+        Me.txtN3NotePersonne3.TabIndex = 21
         Me.txtN3NotePersonne3.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NotePersonne3.Name = "txtN3NotePersonne3"
         Me.ToolTip1.SetToolTip(Me.txtN3NotePersonne3, "Entrer des renseignements sur la personne 3." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -522,7 +524,7 @@ Partial Class frmNotaire3
         Me.txtN3PrenomPersonne4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3PrenomPersonne4.Location = New System.Drawing.Point(94, 93)
         Me.txtN3PrenomPersonne4.Size = New System.Drawing.Size(182, 20)
-        Me.txtN3PrenomPersonne4.TabIndex = 20
+        Me.txtN3PrenomPersonne4.TabIndex = 22
         Me.txtN3PrenomPersonne4.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3PrenomPersonne4.Name = "txtN3PrenomPersonne4"
         Me.ToolTip1.SetToolTip(Me.txtN3PrenomPersonne4, "Entrer le ou les prénoms de la personne 4 (majuscule automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F9 / F10 : recopier ici la mémoire n° 1 / n° 2," & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+F9 / Ctrl+F10 : mémoriser ce personnage (prénoms, patronyme, note).")
@@ -533,7 +535,7 @@ Partial Class frmNotaire3
         Me.txtN3NomPersonne4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NomPersonne4.Location = New System.Drawing.Point(282, 93)
         Me.txtN3NomPersonne4.Size = New System.Drawing.Size(130, 20)
-        Me.txtN3NomPersonne4.TabIndex = 21
+        Me.txtN3NomPersonne4.TabIndex = 23
         Me.txtN3NomPersonne4.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NomPersonne4.Name = "txtN3NomPersonne4"
         Me.ToolTip1.SetToolTip(Me.txtN3NomPersonne4, "Entrer le patronyme de la personne 4 (casse automatique)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Particules traitées :" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "d', de, du, l', le, la, de la.")
@@ -544,7 +546,7 @@ Partial Class frmNotaire3
         Me.txtN3NotePersonne4.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NotePersonne4.Location = New System.Drawing.Point(418, 93)
         Me.txtN3NotePersonne4.Size = New System.Drawing.Size(335, 20)
-        Me.txtN3NotePersonne4.TabIndex = 22
+        Me.txtN3NotePersonne4.TabIndex = 24
         Me.txtN3NotePersonne4.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NotePersonne4.Name = "txtN3NotePersonne4"
         Me.ToolTip1.SetToolTip(Me.txtN3NotePersonne4, "Entrer des renseignements sur la personne 4." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ex: 30 ans, forgeron demeurant ..., cousin de ...")
@@ -562,7 +564,7 @@ Partial Class frmNotaire3
         Me.txtN3NoteGene.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtN3NoteGene.Location = New System.Drawing.Point(16, 363)
         Me.txtN3NoteGene.Size = New System.Drawing.Size(742, 20)
-        Me.txtN3NoteGene.TabIndex = 23
+        Me.txtN3NoteGene.TabIndex = 25
         Me.txtN3NoteGene.ContextMenuStrip = Me.MenuContextClickDroit
         Me.txtN3NoteGene.Multiline = True
         Me.txtN3NoteGene.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
@@ -574,7 +576,7 @@ Partial Class frmNotaire3
         '
         Me.chkSouvenir.AutoSize = True
         Me.chkSouvenir.Location = New System.Drawing.Point(16, 436)
-        Me.chkSouvenir.TabIndex = 24
+        Me.chkSouvenir.TabIndex = 26
         Me.chkSouvenir.Text = "Se souvenir de cette fiche"
         Me.chkSouvenir.Name = "chkSouvenir"
         Me.ToolTip1.SetToolTip(Me.chkSouvenir, "Si cette case est cochée, cette fiche pourra être " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "retrouvée facilement avec la recherche de fiche.")
@@ -584,7 +586,7 @@ Partial Class frmNotaire3
         Me.btnN3NouvelleFiche.BackColor = System.Drawing.Color.Silver
         Me.btnN3NouvelleFiche.Location = New System.Drawing.Point(208, 431)
         Me.btnN3NouvelleFiche.Size = New System.Drawing.Size(102, 26)
-        Me.btnN3NouvelleFiche.TabIndex = 25
+        Me.btnN3NouvelleFiche.TabIndex = 27
         Me.btnN3NouvelleFiche.Text = "Nouvelle fiche"
         Me.btnN3NouvelleFiche.UseVisualStyleBackColor = False
         Me.btnN3NouvelleFiche.Name = "btnN3NouvelleFiche"
@@ -595,7 +597,7 @@ Partial Class frmNotaire3
         Me.btnN3ValiderFiche.BackColor = System.Drawing.Color.Silver
         Me.btnN3ValiderFiche.Location = New System.Drawing.Point(352, 431)
         Me.btnN3ValiderFiche.Size = New System.Drawing.Size(102, 26)
-        Me.btnN3ValiderFiche.TabIndex = 26
+        Me.btnN3ValiderFiche.TabIndex = 28
         Me.btnN3ValiderFiche.Text = "Valider cette fiche"
         Me.btnN3ValiderFiche.UseVisualStyleBackColor = False
         Me.btnN3ValiderFiche.Name = "btnN3ValiderFiche"
@@ -606,7 +608,7 @@ Partial Class frmNotaire3
         Me.btnN3SupprimerFiche.BackColor = System.Drawing.Color.Silver
         Me.btnN3SupprimerFiche.Location = New System.Drawing.Point(496, 431)
         Me.btnN3SupprimerFiche.Size = New System.Drawing.Size(116, 26)
-        Me.btnN3SupprimerFiche.TabIndex = 27
+        Me.btnN3SupprimerFiche.TabIndex = 29
         Me.btnN3SupprimerFiche.Text = "Supprimer cette fiche"
         Me.btnN3SupprimerFiche.UseVisualStyleBackColor = False
         Me.btnN3SupprimerFiche.Name = "btnN3SupprimerFiche"
@@ -617,7 +619,7 @@ Partial Class frmNotaire3
         Me.btnN3InsererFiche.BackColor = System.Drawing.Color.Silver
         Me.btnN3InsererFiche.Location = New System.Drawing.Point(654, 431)
         Me.btnN3InsererFiche.Size = New System.Drawing.Size(102, 26)
-        Me.btnN3InsererFiche.TabIndex = 28
+        Me.btnN3InsererFiche.TabIndex = 30
         Me.btnN3InsererFiche.Text = "Insérer une fiche"
         Me.btnN3InsererFiche.UseVisualStyleBackColor = False
         Me.btnN3InsererFiche.Name = "btnN3InsererFiche"
