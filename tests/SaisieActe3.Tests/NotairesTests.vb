@@ -232,6 +232,43 @@ Public Class NotairesTests
     End Sub
 
     ''' <summary>
+    ''' Frère / Soeur depuis une naissance : seuls l'enfant et ses parents comptent ; la soeur reçoit
+    ''' le sexe F, le patronyme et les parents de l'enfant précédent.
+    ''' </summary>
+    <Fact>
+    Public Sub SoeurDUnEnfantSaisieAvecLeSexeEtLesParents()
+        NouveauFichier("notaires_fraterie_naissance")
+        Dim f As frmNaissance = Global.SaisieActe3.My.MyProject.Forms.frmNaissance
+        TypeFicheEnCours = -1
+        AfficheFicheNaissance(0)
+        f.txtNTypeActe.SelectedIndex = 0
+        DateActe(f.txtNJour, f.txtNMois, f.txtNAnnee, "1790")
+        Personne(f.txtNPrenomLui, f.txtNNomLui, "Jean", "MARTIN")
+        f.txtNSexe.Text = "M"
+        Personne(f.txtNPrenomPereLui, f.txtNNomPereLui, "Pierre", "MARTIN")
+        Personne(f.txtNPrenomMereLui, f.txtNNomMereLui, "Claire", "LEROY")
+        f.txtNNoteMereLui.Text = "fileuse"
+        Assert.True(ValiderFicheNaissance(True))
+        NoFicheEnCours = NbFiche
+
+        Dim ff As frmFraterie = Global.SaisieActe3.My.MyProject.Forms.frmFraterie
+        ff.Visible = True
+        Assert.False(ff.rbFFrereElle.Visible)
+        ff.rbFSoeurLui.Checked = True
+        ff.btnFValider.PerformClick()
+
+        Assert.Equal(2, ChoixFraterie)
+        Assert.Equal(-1, TypeFicheEnCours)
+        Assert.Equal(2, NbFiche)
+        Assert.Equal("F", f.txtNSexe.Text)
+        Assert.Equal("MARTIN", f.txtNNomLui.Text)
+        Assert.Equal("", f.txtNPrenomLui.Text)
+        Assert.Equal("Pierre", f.txtNPrenomPereLui.Text)
+        Assert.Equal("LEROY", f.txtNNomMereLui.Text)
+        Assert.Equal("fileuse", f.txtNNoteMereLui.Text)
+    End Sub
+
+    ''' <summary>
     ''' Un acte sans son personnage obligatoire (vendeur et acheteur ; notaire et personne 1) est
     ''' refusé : marque d'erreur sur le personnage manquant, navigation coupée, rien d'écrit.
     ''' </summary>
