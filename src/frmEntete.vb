@@ -101,9 +101,9 @@ Public Class frmEntete
         FicheEntete(MAILAUTEURSAISIE_11) = txtEMailSaisie.Text
         FicheEntete(MAILAUTEURNUMERISATION_12) = txtEMailNumerisation.Text
         FicheEntete(TYPEDOCUMENT_14) = CodesTypeDocument(Math.Max(cmbTypeDocument.SelectedIndex, 0))
-        ' Les retours à la ligne des notes sont stockés en '$'
-        FicheEntete(PENSEBETE_37) = txtEPenseBete.Text.Replace(vbNewLine, "$")
-        FicheEntete(NOTEGENE_41) = txtENoteGenerale.Text.Replace(vbNewLine, "$")
+        ' Les retours à la ligne des notes sont stockés en '$' (vbLf seul : saisie sous Mono)
+        FicheEntete(PENSEBETE_37) = txtEPenseBete.Text.Replace(vbNewLine, "$").Replace(vbLf, "$")
+        FicheEntete(NOTEGENE_41) = txtENoteGenerale.Text.Replace(vbNewLine, "$").Replace(vbLf, "$")
         ToutesLesFiches(0) = Join(FicheEntete, vbTab)
 
         PositionFenetreX = Me.Location.X
@@ -148,6 +148,11 @@ Public Class frmEntete
         ReDim ToutesLesFiches(0)
         NbFiche = -1
         Visibilite_Menus_Fichier_Outils(1)
+    End Sub
+
+    ' Réaffichée par Nouveau ou Identifiant : elle passe devant les fenêtres de saisie
+    Private Sub frmEntete_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Me.Visible Then Me.BringToFront()
     End Sub
 
     ' **************************************************************************

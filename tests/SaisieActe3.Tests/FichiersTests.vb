@@ -206,6 +206,7 @@ Public Class FichiersTests
         ent.txtEAuteurSaisie.Text = "Marie Curie"
         ent.txtEMailSaisie.Text = "marie@exemple.fr"
         ent.txtEPenseBete.Text = "ligne 1" & vbNewLine & "ligne 2"
+        ent.txtENoteGenerale.Text = "note 1" & vbLf & "note 2"
         ' btnNomFichier ouvre une boîte de dialogue : on pose ce qu'elle donne
         modDefinition.NomFichierUtilise = Path.Combine(sDossier, "paris.sz3")
         ent.btnNomFichier.Text = "paris.sz3"
@@ -227,6 +228,7 @@ Public Class FichiersTests
         Assert.Equal("marie@exemple.fr", entete(11))
         Assert.Equal("e", entete(14))
         Assert.Equal("ligne 1$ligne 2", entete(37))
+        Assert.Equal("note 1$note 2", entete(41))
     End Sub
 
     ' Annuler l'entête d'une création : pas de fichier, retour à l'état sans fichier
