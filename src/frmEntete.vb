@@ -68,6 +68,7 @@ Public Class frmEntete
     ' **************************************************************************
     Private Sub btnValider_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnValider.Click
         Dim sEntete As String
+        Dim bCreation As Boolean
 
         If txtEInsee.Text.Length < 2 Then
             Chaine = "Le N° Insee de la paroisse/commune n'est pas renseigné !" & vbCrLf
@@ -118,8 +119,9 @@ Public Class frmEntete
         End If
 
         EnregistrerFichier(NomFichierUtilise, ToutesLesFiches, NbFiche)
-        Me.Visible = False
-        If Not btnNomFichier.Enabled Then
+        bCreation = btnNomFichier.Enabled
+        FermerEntete()
+        If Not bCreation Then
             ' Identifiant : le menu désactivé à l'ouverture de l'entête redevient actif
             My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
         Else
@@ -133,11 +135,14 @@ Public Class frmEntete
     ' * Annuler : fermeture sans fichier (création) ou sans changement         *
     ' **************************************************************************
     Private Sub btnAnnuler_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnnuler.Click
-        PositionFenetreX = Me.Location.X
-        PositionFenetreY = Me.Location.Y
-        Me.Visible = False
+        Dim bCreation As Boolean = btnNomFichier.Enabled
+        FermerEntete()
+        AbandonEntete(bCreation)
+    End Sub
+
+    Private Sub AbandonEntete(ByVal bCreation As Boolean)
         ' Identifiant : le fichier ouvert reste tel quel
-        If Not btnNomFichier.Enabled Then
+        If Not bCreation Then
             My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
             Exit Sub
         End If
@@ -150,9 +155,18 @@ Public Class frmEntete
         Visibilite_Menus_Fichier_Outils(1)
     End Sub
 
-    ' Réaffichée par Nouveau ou Identifiant : elle passe devant les fenêtres de saisie
+    ' Masquée et non fermée : la même fenêtre garde les départements chargés au démarrage
+    Private Sub FermerEntete()
+        PositionFenetreX = Me.Location.X
+        PositionFenetreY = Me.Location.Y
+        Me.Visible = False
+    End Sub
+
+    ' Réaffichée par Nouveau ou Identifiant : elle passe devant les fenêtres de saisie.
+    ' Rouverte par ShowDialog (importation) après avoir été affichée, Mono la laisse inactive : on la réactive
     Private Sub frmEntete_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible Then Me.BringToFront()
+        If Me.Visible And Me.Modal Then Me.Enabled = False : Me.Enabled = True
     End Sub
 
     ' **************************************************************************
@@ -167,6 +181,7 @@ Public Class frmEntete
             Exit Sub
         End If
         If bValidationEnCours Or e.CloseReason <> CloseReason.UserClosing Then Exit Sub
+        ' La fenêtre reste chargée ; sans Annuler (importation), l'entête doit être validée
         e.Cancel = True
         If btnAnnuler.Enabled Then btnAnnuler_Click(btnAnnuler, EventArgs.Empty)
     End Sub
