@@ -30,8 +30,8 @@ Public Class EtatsTests
         ToutesLesFiches(0) = UneFiche("X", "12345", "Saint-Test", "1E5", "Marie Dupont", "")
         fiches.CopyTo(ToutesLesFiches, 1)
         NbFiche = fiches.Length
-        ' Sous Mono, le FileInfo d'un fichier absent refuse ensuite l'attribut lecture seule (message
-        ' d'erreur) : le fichier existe donc déjà, comme lors d'un réenregistrement.
+        ' Le fichier existe déjà, comme lors d'un réenregistrement (sous Mono, tant que
+        ' EcrireFichierCompresseDonnees ne relit pas l'état d'un fichier qu'il vient de créer).
         File.WriteAllText(nom, "")
         Global.SaisieActe3.modOutils.EnregistrerFichier(nom, ToutesLesFiches, NbFiche)
         ReDim ToutesLesFiches(0)
