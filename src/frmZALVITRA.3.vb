@@ -221,7 +221,7 @@ Partial Public Class frmZALVITRA
                 type_acte = "Contrat de Mariage"
                 NomFichierSortie = NomFichierSortie & "_CM"
             Case "V-Migrant"
-                type_acte = "Contrat de Mariage"
+                type_acte = "Migrant"
                 NomFichierSortie = NomFichierSortie & "_Mig"
             ' An unknown type returns Nothing and creates no file.
             Case Else
