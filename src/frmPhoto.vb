@@ -36,7 +36,7 @@ Public Class frmPhoto
         If picPhoto.Image IsNot Nothing Then picPhoto.Image.Dispose()
         picPhoto.Image = image
         lblChemin.Text = chemin
-        Me.Text = "Photo - " & Path.GetFileName(chemin)
+        Me.Text = "Photo - " & Path.GetFileName(chemin.Replace("\", "/"))
     End Sub
 
     ''' <summary>

@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports System.Windows.Forms
+Imports System.Diagnostics
 
 Public Class OutilsTests
 
@@ -91,7 +92,7 @@ Public Class OutilsTests
         f.txtMotChoisi2.Text = "zéphirin"
         Declencher(f, "btnAjouter_Click", f.btnAjouter2)
         Assert.Contains("zéphirin", f.ListBox2.Items.Cast(Of String)())
-        Assert.Contains("zéphirin", File.ReadAllLines(Path.Combine(Global.SaisieActe3.modDefinition.sDirSaisieacte, "SA_dicoprenom.dic"), System.Text.Encoding.Default))
+        Assert.Contains("zéphirin", File.ReadAllLines(Global.SaisieActe3.modDefinition.sDirSaisieacte & "\SA_dicoprenom.dic", System.Text.Encoding.Default))
 
         ' la saisie semi-automatique complète "zép" en "zéphirin" dans une zone de prénom
         Dim zone As New TextBox With {.Name = "txtNPrenom"}
@@ -105,7 +106,75 @@ Public Class OutilsTests
         Assert.Equal("zéphirin", f.txtMotChoisi2.Text)
         Declencher(f, "btnOter_Click", f.btnOter2)
         Assert.DoesNotContain("zéphirin", f.ListBox2.Items.Cast(Of String)())
-        Assert.Equal(6, File.ReadAllLines(Path.Combine(Global.SaisieActe3.modDefinition.sDirSaisieacte, "SA_dicoprenom.dic")).Length)
+        Assert.Equal(6, File.ReadAllLines(Global.SaisieActe3.modDefinition.sDirSaisieacte & "\SA_dicoprenom.dic").Length)
+    End Sub
+
+    ' Fiche de 50 champs : type, jour, mois, année, prénom, nom
+    Private Function FicheActe(ByVal type As String, ByVal prenom As String, ByVal nom As String) As String
+        Dim champs(49) As String
+        For i As Integer = 0 To 49
+            champs(i) = ""
+        Next
+        champs(0) = type : champs(1) = "05" : champs(2) = "03" : champs(3) = "1750"
+        champs(4) = prenom : champs(5) = nom
+        Return String.Join(vbTab, champs)
+    End Function
+
+    <Fact>
+    Public Sub RechercheTrouveLesFichesParPatronymeEtPrenom()
+        Global.SaisieActe3.modDefinition.ToutesLesFiches = New String() {FicheActe("Entete", "", ""), FicheActe("N", "Jean", "DURAND"), FicheActe("X", "Jean", "DURAND"), FicheActe("S", "Marie", "Durandet"), FicheActe("N", "Pierre", "DUPONT")}
+        Global.SaisieActe3.modDefinition.NbFiche = 4
+        Dim f As frmRechercheActe = Global.SaisieActe3.My.MyProject.Forms.frmRechercheActe
+        f.optFichierEnCours.Checked = True
+        f.txtRNom.Text = "durand"
+        f.txtRPrenom.Text = ""
+        Declencher(f, "btnRechercher_Click", f.btnRechercher)
+        Assert.Equal(2, f.lstResultats.Items.Count)   ' la fiche supprimée (X) est ignorée
+        Assert.Equal("Fiche 1 - N - 05 03 1750 - Jean DURAND", f.lstResultats.Items(0))
+        Assert.Equal("Fiche 3 - S - 05 03 1750 - Marie Durandet", f.lstResultats.Items(1))
+        f.txtRPrenom.Text = "MAR"
+        Declencher(f, "btnRechercher_Click", f.btnRechercher)
+        Assert.Equal("1 fiche(s) trouvée(s)", f.lblNbTrouves.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PhotoDeLaFenetreDeSaisieEstAffichee()
+        Dim dossier As String = DossierTemporaire()
+        Using image As New System.Drawing.Bitmap(8, 6), flux As FileStream = File.Create(dossier & "\acte12.jpg")
+            image.Save(flux, System.Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Global.SaisieActe3.modOutils.AfficherLaPhoto(dossier, "acte12")
+        Dim f As frmPhoto = Global.SaisieActe3.My.MyProject.Forms.frmPhoto
+        Assert.True(f.Visible)
+        Assert.Equal(8, f.picPhoto.Image.Width)
+        Assert.Equal("Photo - acte12.jpg", f.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CalculatriceLanceCalcExeTrouveSurLePath()
+        Dim dossier As String = DossierTemporaire()
+        Dim temoin As String = Path.Combine(dossier, "lancee")
+        File.WriteAllText(Path.Combine(dossier, "calc.exe"), "#!/bin/sh" & vbLf & "touch '" & temoin & "'" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(dossier, "calc.exe")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", dossier & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Global.SaisieActe3.modOutils.RaccourcisClavier(New KeyEventArgs(Keys.F6))
+        For i As Integer = 1 To 50
+            If File.Exists(temoin) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(File.Exists(temoin))
+    End Sub
+
+    <Fact>
+    Public Sub AProposEtConfigDonnentVersionSystemeEtDossiers()
+        Dim f As frmAboutBox = Global.SaisieActe3.My.MyProject.Forms.frmAboutBox
+        Declencher(f, "frmAboutBox_Load", f)
+        Assert.Equal("Version " & GetType(frmAboutBox).Assembly.GetName().Version.ToString, f.lblVersion.Text)
+        Global.SaisieActe3.modDefinition.sDirSaisieacte = "/donnees/SaisieActe3"
+        Dim texte As String = Global.SaisieActe3.modOutils.TexteInformationsSysteme()
+        Assert.Contains("Version de .NET : " & Environment.Version.ToString, texte)
+        Assert.Contains("Dossier des données : /donnees/SaisieActe3", texte)
     End Sub
 
 End Class
