@@ -10,7 +10,7 @@ Partial Public Class frmSaisieActe
     ''' Both recent-file handlers are the same apart from the menu item whose text supplies the file
     ''' name.
     ''' </summary>
-    Private Sub MenuFichierRecent3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuFichierRecent3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuFichierRecent3.Click
         ' Resets to the empty state: a one-slot array and NbFiche at -1. The chosen file is then
         ' loaded into this state rather than added to records already held.
         ReDim ToutesLesFiches(0)
@@ -19,7 +19,7 @@ Partial Public Class frmSaisieActe
         modOutils.ChoixFichierDepouillement(NomFichierUtilise, ToutesLesFiches, NbFiche, FicheEntete)
     End Sub
 
-    Private Sub MenuFichierRecent4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuFichierRecent4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuFichierRecent4.Click
         ReDim ToutesLesFiches(0)
         NbFiche = -1
         NomFichierUtilise = MenuFichierRecent4.Text
@@ -105,7 +105,7 @@ Partial Public Class frmSaisieActe
     Private Sub MenuOutilsCalendrier_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsCalendrier.Click
         frmCalendrier.Visible = True
     End Sub
-    Private Sub MenuOutilsInsee_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsInsee_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsInsee.Click
         modOutils.ChargerFichierInsee()
         frmInsee.Visible = True
     End Sub
@@ -180,28 +180,28 @@ Partial Public Class frmSaisieActe
     ''' The third argument to TraitementEtat carries the short-format option from
     ''' MenuOutilsFormatCourt. Report handlers differ only by the first argument, the report code.
     ''' </summary>
-    Private Sub MenuOutilsB_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsB.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(11, True, True)
         Else
             modEtatCode.TraitementEtat(11, True, False)
         End If
     End Sub
-    Private Sub MenuOutilsCN_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsCN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsCN.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(21, True, True)
         Else
             modEtatCode.TraitementEtat(21, True, False)
         End If
     End Sub
-    Private Sub MenuOutilsCM_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsCM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsCM.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(22, True, True)
         Else
             modEtatCode.TraitementEtat(22, True, False)
         End If
     End Sub
-    Private Sub MenuOutilsCD_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsCD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsCD.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(23, True, True)
         Else
@@ -230,7 +230,7 @@ Partial Public Class frmSaisieActe
         End If
     End Sub
 
-    Private Sub MenuOutilsAN_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsAN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsAN.Click
         If MenuOutilsFormatCourt.Checked Then
             modEtatCode.TraitementEtat(31, True, True)
         Else
@@ -280,7 +280,7 @@ Partial Public Class frmSaisieActe
     Private Sub MenuOutilsRecherche_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsRecherche.Click
         frmRechercheActe.Visible = True
     End Sub
-    Private Sub MenuOutilsStat_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MenuOutilsStat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOutilsStat.Click
         modOutils.Statistique()
     End Sub
     Private Sub MenuAProposDeSaisieActe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuAProposDeSaisieActe.Click
@@ -477,7 +477,7 @@ Partial Public Class frmSaisieActe
     ''' Ctrl+Alt+NumPad5 toggles administration mode. Entering it needs the modal password dialog,
     ''' and only bPwd set to True reveals the administration menu. Leaving it needs no password.
     ''' </summary>
-    Private Sub frmSaisieActe_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmSaisieActe_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.Alt And e.Control And e.KeyCode = Keys.NumPad5 Then
             ' bAdministrateur only tracks whether the menu is currently revealed. It is reset on
             ' every exit, so each entry asks for the password again.
@@ -538,13 +538,13 @@ Partial Public Class frmSaisieActe
         sr = New StreamReader(FICHIER_S1, System.Text.Encoding.Default)
         sw = New StreamWriter(FICHIER_S2, False, System.Text.Encoding.Default)
         ' The input must hold whole records of four lines. If the last record is short, ReadLine
-        ' returns Nothing for the missing lines, and sContext.Contains then throws.
+        ' returns Nothing for the missing lines, and that record is not written.
         Do While Not sr.EndOfStream
             sDef = sr.ReadLine()
             sNat = sr.ReadLine()
             stemp = sr.ReadLine()
             sContext = sr.ReadLine()
-            If sContext.Contains("Louise BERTRANDOU") Then
+            If sContext IsNot Nothing AndAlso sContext.Contains("Louise BERTRANDOU") Then
                 Dim sPrenom, sNom As String
                 Dim scoupe() As String
                 Dim position As Integer
