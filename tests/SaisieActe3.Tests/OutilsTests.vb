@@ -171,10 +171,36 @@ Public Class OutilsTests
         Dim f As frmAboutBox = Global.SaisieActe3.My.MyProject.Forms.frmAboutBox
         Declencher(f, "frmAboutBox_Load", f)
         Assert.Equal("Version " & GetType(frmAboutBox).Assembly.GetName().Version.ToString, f.lblVersion.Text)
-        Global.SaisieActe3.modDefinition.sDirSaisieacte = "/donnees/SaisieActe3"
+        Dim dossier As String = DossierTemporaire()
+        Global.SaisieActe3.modDefinition.sDirSaisieacte = dossier
         Dim texte As String = Global.SaisieActe3.modOutils.TexteInformationsSysteme()
         Assert.Contains("Version de .NET : " & Environment.Version.ToString, texte)
-        Assert.Contains("Dossier des données : /donnees/SaisieActe3", texte)
+        Assert.Contains("Dossier des données : " & dossier, texte)
+    End Sub
+
+    <Fact>
+    Public Sub OptionsNumerotationEtSaisieNMDSontGardeesDansLaConfiguration()
+        Dim f As frmSaisieActe = Global.SaisieActe3.My.MyProject.Forms.frmSaisieActe
+        Global.SaisieActe3.modOutils.InitialisationLancementProgramme()
+        Global.SaisieActe3.modDefinition.sDirSaisieacte = DossierTemporaire()
+        Global.SaisieActe3.modDefinition.iniNumerotationAuto = False
+        Global.SaisieActe3.modDefinition.iniSaisieNMD = True
+        f.MenuOutilsNumerotation.Checked = False
+        f.MenuOutilsSaisieNMD.Checked = True
+        f.MenuOutilsNumerotation.PerformClick()
+        f.MenuOutilsSaisieNMD.PerformClick()
+        Assert.True(Global.SaisieActe3.modDefinition.iniNumerotationAuto)
+        Assert.False(Global.SaisieActe3.modDefinition.iniSaisieNMD)
+        Assert.True(f.MenuOutilsNumerotation.Checked)
+
+        ' gardées à la sortie, relues au démarrage suivant
+        Global.SaisieActe3.modOutils.SauverFichierConfigurationXML()
+        Global.SaisieActe3.modDefinition.iniNumerotationAuto = False
+        Global.SaisieActe3.modDefinition.iniSaisieNMD = True
+        Global.SaisieActe3.modOutils.OuvrirFichierConfigurationXML()
+        Assert.True(Global.SaisieActe3.modDefinition.iniNumerotationAuto)
+        Assert.False(Global.SaisieActe3.modDefinition.iniSaisieNMD)
+        Assert.False(f.MenuOutilsSaisieNMD.Checked)
     End Sub
 
 End Class
