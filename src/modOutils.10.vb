@@ -395,7 +395,7 @@ Module modOutils
                         Valid = False
                     End If
                     'Code temporaire : remplacement des retoururs chariots pour compatibilité
-                    Fiche(n) = frmMariage.txtMNoteGene.Text.Replace(vbCrLf, "$")
+                    Fiche(n) = frmMariage.txtMNoteGene.Text.Replace(vbCrLf, "$").Replace(vbLf, "$")
 
 
                 Case 42

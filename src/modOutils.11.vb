@@ -193,7 +193,7 @@ Partial Module modOutils
                     ' break.
                     If TraiterValiderChampNote(frmDeces.txtDNoteGene, err, 512) = False Then bOK = False
                     'toutes les notes multilignes sont formatées avec un $ entre chaque ligne
-                    Fiche(i) = frmDeces.txtDNoteGene.Text.Replace(vbNewLine, "$")
+                    Fiche(i) = frmDeces.txtDNoteGene.Text.Replace(vbNewLine, "$").Replace(vbLf, "$")
 
                 Case 42 'Date réelle
                     If TraiterValiderChampNote(frmDeces.txtDDateReelle, err, 150) = False Then bOK = False
@@ -404,7 +404,7 @@ Partial Module modOutils
                     ' break.
                     If TraiterValiderChampNote(frmNotaire3.txtN3NoteGene, err, 512) = False Then bOK = False
                     'toutes les notes multilignes sont formatées avec un $ entre chaque ligne
-                    Fiche(i) = frmNotaire3.txtN3NoteGene.Text.Replace(vbNewLine, "$")
+                    Fiche(i) = frmNotaire3.txtN3NoteGene.Text.Replace(vbNewLine, "$").Replace(vbLf, "$")
 
                 Case 42 'Nature acte
                     If TraiterValiderChampNote(frmNotaire3.txtN3NatureMinute, err, 150) = False Then bOK = False

@@ -261,7 +261,7 @@ Partial Module modOutils
                     End If
                     ' Each line break becomes "$" so the note fits in one slot, e.g. "a" CRLF "b"
                     ' is stored as "a$b". Only CRLF pairs are replaced; a lone LF is kept.
-                    Fiche(i) = frmNotaire1.txtN1NoteGene.Text.Replace(VB.Constants.vbNewLine, "$")
+                    Fiche(i) = frmNotaire1.txtN1NoteGene.Text.Replace(VB.Constants.vbNewLine, "$").Replace(vbLf, "$")
 
                 Case 42
                     If Not TraiterValiderChampNote(frmNotaire1.txtN1NatureMinute, ErrProvider, 150) Then

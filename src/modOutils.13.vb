@@ -172,7 +172,7 @@ Partial Module modOutils
                     If TraiterValiderChampNote(frmNotaire2.txtN2NoteGene, sErreur, 512) = False Then Trouve = False
                     ' Line breaks are stored as "$", which keeps the multi-line note in a single
                     ' field value.
-                    Fiche(i) = frmNotaire2.txtN2NoteGene.Text.Replace(vbCrLf, "$")
+                    Fiche(i) = frmNotaire2.txtN2NoteGene.Text.Replace(vbCrLf, "$").Replace(vbLf, "$")
 
                 Case 42 'Nature de la minute
                     If TraiterValiderChampNote(frmNotaire2.txtN2NatureMinute, sErreur, 150) = False Then Trouve = False

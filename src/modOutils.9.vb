@@ -194,7 +194,7 @@ Partial Module modOutils
                             ' Line breaks are stored as "$" so the note is kept on one line. After
                             ' this, a "$" typed by the user cannot be told apart from a former
                             ' line break.
-                            Fiche(x) = .txtNNoteGene.Text.Replace(vbCrLf, "$")
+                            Fiche(x) = .txtNNoteGene.Text.Replace(vbCrLf, "$").Replace(vbLf, "$")
                         Case 42
                             'txtDateReelle
                             If Not TraiterValiderChampNote(.txtNDateReelle, .ErrorProviderN, 150) Then result = False

@@ -195,7 +195,7 @@ Public Class FichiersTests
         Assert.True(ent.Visible)
         Assert.True(ent.txtCommune.Visible)
         ' 75 Paris : ses communes, puis la commune choisie donne le N° Insee et le nom
-        ent.cmbDepartement.SelectedIndex = 3
+        ent.cmbDepartement.SelectedIndex = 4
         Assert.True(ent.cmbCommune.Visible)
         Assert.False(ent.txtEInsee.Enabled)
         ent.cmbCommune.SelectedIndex = 0
