@@ -66,7 +66,7 @@ Partial Module modExportImport
             ' le nom du fichier.
             frmEntete.btnAnnuler.Enabled = False
             frmEntete.ShowDialog()
-            frmEntete.btnAnnuler.Enabled = False
+            frmEntete.btnAnnuler.Enabled = True
 
             ' *****=================================================================================================
         Else
