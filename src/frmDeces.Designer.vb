@@ -262,9 +262,7 @@ Partial Class frmDeces
         Me.HelpProvider1.SetShowHelp(Me.lstDNumeroFiche, True)
         Me.lstDNumeroFiche.InterceptArrowKeys = False
         Me.lstDNumeroFiche.Maximum = New Decimal(New Integer() {10000, 0, 0, 0})
-        Me.lstDNumeroFiche.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.lstDNumeroFiche.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.lstDNumeroFiche.Value = New Decimal(New Integer() {1, 0, 0, 0})
         Me.lstDNumeroFiche.Location = New System.Drawing.Point(83, 51)
         Me.lstDNumeroFiche.Name = "lstDNumeroFiche"
         Me.lstDNumeroFiche.Size = New System.Drawing.Size(58, 20)

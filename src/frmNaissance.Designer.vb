@@ -254,9 +254,7 @@ Partial Class frmNaissance
         Me.HelpProvider1.SetShowHelp(Me.lstNNumeroFiche, True)
         Me.lstNNumeroFiche.InterceptArrowKeys = False
         Me.lstNNumeroFiche.Maximum = New Decimal(New Integer() {10000, 0, 0, 0})
-        Me.lstNNumeroFiche.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.lstNNumeroFiche.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.lstNNumeroFiche.Value = New Decimal(New Integer() {1, 0, 0, 0})
         Me.lstNNumeroFiche.Location = New System.Drawing.Point(83, 51)
         Me.lstNNumeroFiche.Name = "lstNNumeroFiche"
         Me.lstNNumeroFiche.Size = New System.Drawing.Size(58, 20)

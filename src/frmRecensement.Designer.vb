@@ -177,9 +177,7 @@ Partial Class frmRecensement
         Me.HelpProvider1.SetShowHelp(Me.lstReNumeroFiche, True)
         Me.lstReNumeroFiche.InterceptArrowKeys = False
         Me.lstReNumeroFiche.Maximum = New Decimal(New Integer() {10000, 0, 0, 0})
-        Me.lstReNumeroFiche.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.lstReNumeroFiche.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.lstReNumeroFiche.Value = New Decimal(New Integer() {1, 0, 0, 0})
         Me.lstReNumeroFiche.Location = New System.Drawing.Point(83, 51)
         Me.lstReNumeroFiche.Name = "lstReNumeroFiche"
         Me.lstReNumeroFiche.Size = New System.Drawing.Size(58, 20)
