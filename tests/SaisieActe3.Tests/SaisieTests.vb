@@ -225,7 +225,7 @@ Public Class SaisieTests
         TypeFicheEnCours = -1
         AfficheFicheNaissance(0)
         f.txtNJour.Text = "1" : f.txtNMois.Text = "1" : f.txtNAnnee.Text = "1700"
-        f.txtNPrenomPereLui.Text = "pierre" : f.txtNNomPereLui.Text = "dupont"
+        f.txtNPrenomPereLui.Text = "pierre" : f.txtNNomPereLui.Text = "dupont" : f.txtNSexe.Text = "?"
 
         f.txtNTypeActe.SelectedIndex = 0
         Assert.False(ValiderFicheNaissance(False))
