@@ -184,6 +184,8 @@ Public Class SaisieTests
     <InlineData("29", "02", "1791", -3)>
     <InlineData("29", "02", "1792", 0)>
     <InlineData("29", "02", "1800", -3)>
+    <InlineData("12", "GERM", "05", 0)>
+    <InlineData("06", "COMP", "03", 0)>
     <InlineData("31", "GERM", "05", -3)>
     <InlineData("06", "COMP", "04", -3)>
     <InlineData("12", "VEND", "1795", -10)>
