@@ -668,7 +668,7 @@ Partial Class frmNaissance
         Me.GroupBox2N.Name = "GroupBox2N"
         Me.GroupBox2N.Size = New System.Drawing.Size(760, 120)
         Me.GroupBox2N.TabIndex = 40
-        Me.GroupBox2N.Text = "TÉMOINS (parrain, marraine, ...)"
+        Me.GroupBox2N.Text = "TÉMOINS"
         Me.GroupBox2N.Controls.Add(Me.LabelNTP)
         Me.GroupBox2N.Controls.Add(Me.LabelNTN)
         Me.GroupBox2N.Controls.Add(Me.LabelNTO)
