@@ -68,6 +68,7 @@ Public Class frmEntete
     ' **************************************************************************
     Private Sub btnValider_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnValider.Click
         Dim sEntete As String
+        Dim bCreation As Boolean
 
         If txtEInsee.Text.Length < 2 Then
             Chaine = "Le N° Insee de la paroisse/commune n'est pas renseigné !" & vbCrLf
@@ -101,9 +102,9 @@ Public Class frmEntete
         FicheEntete(MAILAUTEURSAISIE_11) = txtEMailSaisie.Text
         FicheEntete(MAILAUTEURNUMERISATION_12) = txtEMailNumerisation.Text
         FicheEntete(TYPEDOCUMENT_14) = CodesTypeDocument(Math.Max(cmbTypeDocument.SelectedIndex, 0))
-        ' Les retours à la ligne des notes sont stockés en '$'
-        FicheEntete(PENSEBETE_37) = txtEPenseBete.Text.Replace(vbNewLine, "$")
-        FicheEntete(NOTEGENE_41) = txtENoteGenerale.Text.Replace(vbNewLine, "$")
+        ' Les retours à la ligne des notes sont stockés en '$' (vbLf seul : saisie sous Mono)
+        FicheEntete(PENSEBETE_37) = txtEPenseBete.Text.Replace(vbNewLine, "$").Replace(vbLf, "$")
+        FicheEntete(NOTEGENE_41) = txtENoteGenerale.Text.Replace(vbNewLine, "$").Replace(vbLf, "$")
         ToutesLesFiches(0) = Join(FicheEntete, vbTab)
 
         PositionFenetreX = Me.Location.X
@@ -118,10 +119,13 @@ Public Class frmEntete
         End If
 
         EnregistrerFichier(NomFichierUtilise, ToutesLesFiches, NbFiche)
-        Me.Visible = False
-        My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
-        ' Création d'un fichier (bouton du nom actif) : choix du type de la première fiche
-        If btnNomFichier.Enabled Then
+        bCreation = btnNomFichier.Enabled
+        FermerEntete()
+        If Not bCreation Then
+            ' Identifiant : le menu désactivé à l'ouverture de l'entête redevient actif
+            My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
+        Else
+            ' Création d'un fichier : choix du type de la première fiche
             My.Forms.frmSaisieActe.grpbChoixBMS.Enabled = True
             My.Forms.frmSaisieActe.grpbChoixBMS.Visible = True
         End If
@@ -131,12 +135,17 @@ Public Class frmEntete
     ' * Annuler : fermeture sans fichier (création) ou sans changement         *
     ' **************************************************************************
     Private Sub btnAnnuler_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnnuler.Click
-        PositionFenetreX = Me.Location.X
-        PositionFenetreY = Me.Location.Y
-        Me.Visible = False
-        My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
+        Dim bCreation As Boolean = btnNomFichier.Enabled
+        FermerEntete()
+        AbandonEntete(bCreation)
+    End Sub
+
+    Private Sub AbandonEntete(ByVal bCreation As Boolean)
         ' Identifiant : le fichier ouvert reste tel quel
-        If Not btnNomFichier.Enabled Then Exit Sub
+        If Not bCreation Then
+            My.Forms.frmSaisieActe.MenuFichierIdentifiant.Enabled = True
+            Exit Sub
+        End If
 
         ' Création abandonnée : retour à l'état sans fichier
         BoolCreationFichier = False
@@ -144,6 +153,20 @@ Public Class frmEntete
         ReDim ToutesLesFiches(0)
         NbFiche = -1
         Visibilite_Menus_Fichier_Outils(1)
+    End Sub
+
+    ' Masquée et non fermée : la même fenêtre garde les départements chargés au démarrage
+    Private Sub FermerEntete()
+        PositionFenetreX = Me.Location.X
+        PositionFenetreY = Me.Location.Y
+        Me.Visible = False
+    End Sub
+
+    ' Réaffichée par Nouveau ou Identifiant : elle passe devant les fenêtres de saisie.
+    ' Rouverte par ShowDialog (importation) après avoir été affichée, Mono la laisse inactive : on la réactive
+    Private Sub frmEntete_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Me.Visible Then Me.BringToFront()
+        If Me.Visible And Me.Modal Then Me.Enabled = False : Me.Enabled = True
     End Sub
 
     ' **************************************************************************
@@ -158,6 +181,7 @@ Public Class frmEntete
             Exit Sub
         End If
         If bValidationEnCours Or e.CloseReason <> CloseReason.UserClosing Then Exit Sub
+        ' La fenêtre reste chargée ; sans Annuler (importation), l'entête doit être validée
         e.Cancel = True
         If btnAnnuler.Enabled Then btnAnnuler_Click(btnAnnuler, EventArgs.Empty)
     End Sub
