@@ -254,9 +254,7 @@ Partial Class frmNaissance
         Me.HelpProvider1.SetShowHelp(Me.lstNNumeroFiche, True)
         Me.lstNNumeroFiche.InterceptArrowKeys = False
         Me.lstNNumeroFiche.Maximum = New Decimal(New Integer() {10000, 0, 0, 0})
-        Me.lstNNumeroFiche.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.lstNNumeroFiche.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.lstNNumeroFiche.Value = New Decimal(New Integer() {1, 0, 0, 0})
         Me.lstNNumeroFiche.Location = New System.Drawing.Point(83, 51)
         Me.lstNNumeroFiche.Name = "lstNNumeroFiche"
         Me.lstNNumeroFiche.Size = New System.Drawing.Size(58, 20)
@@ -670,7 +668,7 @@ Partial Class frmNaissance
         Me.GroupBox2N.Name = "GroupBox2N"
         Me.GroupBox2N.Size = New System.Drawing.Size(760, 120)
         Me.GroupBox2N.TabIndex = 40
-        Me.GroupBox2N.Text = "TÉMOINS (parrain, marraine, ...)"
+        Me.GroupBox2N.Text = "TÉMOINS"
         Me.GroupBox2N.Controls.Add(Me.LabelNTP)
         Me.GroupBox2N.Controls.Add(Me.LabelNTN)
         Me.GroupBox2N.Controls.Add(Me.LabelNTO)
