@@ -3,7 +3,7 @@ Option Explicit On
 Module modCalendrierCode
 
     ' Codes des mois républicains, dans l'ordre de l'année (COMP : jours complémentaires)
-    Private ReadOnly sMoisRepublicains() As String = {"VEND", "BRUM", "FRIM", "NIVO", "PLUV", "VENT", "GERM", "FLOR", "PRAI", "MESS", "THER", "FRUC", "COMP"}
+    Public ReadOnly sMoisRepublicains() As String = {"VEND", "BRUM", "FRIM", "NIVO", "PLUV", "VENT", "GERM", "FLOR", "PRAI", "MESS", "THER", "FRUC", "COMP"}
 
     ''' <summary>
     ''' Vrai pour les années sextiles du calendrier républicain (III, VII, XI), qui ont six jours

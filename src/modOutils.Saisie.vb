@@ -7,9 +7,6 @@ Partial Module modOutils
     '                    MODOUTILS : CONTRÔLES COMMUNS DES FICHES DE SAISIE
     '###############################################################################
 
-    ' Codes (4 lettres) des mois du calendrier républicain, tels que TraiterValiderChampDate les laisse dans le champ mois
-    Private ReadOnly MoisRepublicains() As String = {"VEND", "BRUM", "FRIM", "NIVO", "PLUV", "VENT", "GERM", "FLOR", "PRAI", "MESS", "THER", "FRUC", "COMP"}
-
     Public Sub VerificationPrenomPatronymeNonNuls(ByVal prenom As TextBox, ByVal nom As TextBox)
 
         '###AIDE_VerificationPrenomPatronymeNonNuls
@@ -83,7 +80,7 @@ Partial Module modOutils
                 If Valeur_Num < 1 Or Valeur_Num > 31 Then Return 1
 
             Case 2 'Mois
-                If Array.IndexOf(MoisRepublicains, valeur.ToUpper) >= 0 Then Return 0
+                If Array.IndexOf(sMoisRepublicains, valeur.ToUpper) >= 0 Then Return 0
                 If Not EntierPositif(valeur, Valeur_Num) Then Return 2
                 If Valeur_Num < 1 Or Valeur_Num > 12 Then Return 2
 
@@ -151,7 +148,7 @@ Partial Module modOutils
         If Jour > 30 Then Return -3
         If txtMois.Text.Trim.ToUpper = "COMP" Then
             If Jour > 6 Then Return -3
-            If Jour = 6 And Annee <> 3 And Annee <> 7 And Annee <> 11 Then Return -3
+            If Jour = 6 And Not AnneeRepublicaineSextile(Annee) Then Return -3
         End If
         Try
             CalculerDateGregorienne(txtJour.Text, txtMois.Text.Trim.ToUpper, txtAnnee.Text, JourG, MoisG, AnneeG)
