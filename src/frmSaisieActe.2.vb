@@ -29,16 +29,17 @@ Partial Public Class frmSaisieActe
         ' FileDrop data is a string array with one full path per dropped file.
         Dim Array() As String = CType(e.Data.GetData(DataFormats.FileDrop), String()) ' On la convertit pour être utilisable en tableau
 
-        NomFichierUtilise = ""
+        Dim NomFichierDepose As String = ""
         ' Only the first dropped path is kept; any further files are ignored.
         For i As Integer = 0 To Array.GetUpperBound(0)
-            If i = 0 Then NomFichierUtilise = Array(i) ' Donc on aura ici un élément par fichier (1 à N)
+            If i = 0 Then NomFichierDepose = Array(i) ' Donc on aura ici un élément par fichier (1 à N)
         Next
 
-        If NomFichierUtilise <> "" Then
+        If NomFichierDepose <> "" Then
             ' A drop while a file is already open is refused with a message rather than replacing
-            ' the open file.
+            ' the open file: NomFichierUtilise takes the dropped path only when the drop is accepted.
             If Not BoolFichierOuvert Then
+                NomFichierUtilise = NomFichierDepose
                 ReDim ToutesLesFiches(0)
                 NbFiche = -1
                 ChoixFichierDepouillement(NomFichierUtilise, ToutesLesFiches, NbFiche, FicheEntete)

@@ -338,6 +338,7 @@ Partial Public Class frmZALVITRA
                     ' after it, while the file is no longer open.
                     SR.Close()
                     doc.Close()
+                    fsPdf.Close()
 
                     ' The label shows the commune number starting at 1, the output file name and
                     ' the record count for this pass.

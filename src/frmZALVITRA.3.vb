@@ -92,19 +92,22 @@ Partial Public Class frmZALVITRA
         Exit Sub
     End Sub
 
+    ' The file of the last document made by CreeDocumentPdf: Document.Close leaves it open, so
+    ' the caller closes it after the document.
+    Private fsPdf As FileStream
+
     ''' <summary>
     ''' On any exception a message is shown and the document is still returned. It may be Nothing,
     ''' or open without its logo and notice, so callers must check it before adding content.
     ''' </summary>
     Private Function CreeDocumentPdf(ByVal nomfic As String, ByVal type_acte As String, ByVal nomcommuneinsee As String) As Document
-        Dim fs As FileStream = Nothing
         Dim doc_pdf As Document = Nothing
         Dim para As Paragraph = Nothing
 
         Try
             doc_pdf = New Document(PageSize.A4)
-            fs = New FileStream(nomfic, FileMode.Create)
-            Dim Wri_pdf As PdfWriter = PdfWriter.GetInstance(doc_pdf, fs)
+            fsPdf = New FileStream(nomfic, FileMode.Create)
+            Dim Wri_pdf As PdfWriter = PdfWriter.GetInstance(doc_pdf, fsPdf)
             ' Permissions 0 grants readers none of the optional rights such as printing or
             ' copying. Encryption has to be set before the document is opened.
             Wri_pdf.SetEncryption(True, Nothing, Nothing, 0)

@@ -228,9 +228,9 @@ Partial Module modExportImport
             Exit Sub
         End If
 
-        ' Encoding.Default is the system ANSI code page, which matches the "1 CHAR ANSI" header
-        ' line.
-        objStreamWriterTxt = New StreamWriter(NomFichier, False, Encoding.Default)
+        ' Code page 1252 is the Windows ANSI code page, which matches the "1 CHAR ANSI" header
+        ' line (under Mono, Encoding.Default is UTF-8).
+        objStreamWriterTxt = New StreamWriter(NomFichier, False, Encoding.GetEncoding(1252))
 
         'Ecriture de l'entête du fichier Gedcom
         objStreamWriterTxt.Write("0 HEAD" & vbCrLf)

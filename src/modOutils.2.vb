@@ -387,7 +387,9 @@ Partial Module modOutils
             Return 0
         End If
 
-        ' Opens on the last record, since nb_fiche is the highest record number.
+        ' Opens on the last record, since nb_fiche is the highest record number. A record read
+        ' from the file counts as validated, so the paging keys work at once.
+        bFicheValidee = True
         ChoixAffichageFiche(nb_fiche)
 
         Return 0

@@ -136,6 +136,10 @@ Public Class AdminTests
         ' Une seule commune publiée
         Assert.False(Directory.Exists(d & "\FichiersPDF\23002-Ajain\"))
         Assert.Equal("1  23001_Nai_NR.pdf   - 2 fiches", f.lblFichierTraite.Text)
+        ' La même publication refaite dans la session réécrit les deux fichiers
+        FichiersTests.RepondreAuxBoites(Sub() Cliquer(f.btnPublierCommune))
+        Assert.Contains("DUPONT Jean", TextePdf(d & "\FichiersPDF\23001-Ahun\23001_Nai_AR.pdf"))
+        Assert.Contains("BERNARD Claude", TextePdf(d & "\FichiersPDF\23001-Ahun\23001_Nai_NR.pdf"))
         f.Close()
     End Sub
 

@@ -242,6 +242,16 @@ Public Class ExportsTests
         Dim i As Integer = Array.IndexOf(g, "0 @I2@ INDI")
         Assert.Equal({"1 NAME Rose/PAOLI/", "1 SEX F", "1 DEAT", "2 DATE 01 DEC 1830"}, g.Skip(i + 1).Take(4).ToArray())
         Assert.Contains("2 NOTE Décès de Rose PAOLI (60 ans)", g)
+
+        ' Le menu écrit le fichier dans la code page 1252 qu'annonce "1 CHAR ANSI"
+        Dim ged As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".ged")
+        NomFichierUtilise = "essai.sz3"
+        FichiersTests.RepondreAuxBoites(Sub() Exporter_Gedcom(), ged)
+        Dim texte As String = Encoding.GetEncoding(1252).GetString(File.ReadAllBytes(ged))
+        File.Delete(ged)
+        Assert.StartsWith("0 HEAD", texte)
+        Assert.Contains("1 CHAR ANSI", texte)
+        Assert.Contains("2 NOTE Baptême de Jean MARTIN", texte)
     End Sub
 
     <Fact>

@@ -288,18 +288,62 @@ Public Class FichiersTests
         Assert.Equal(chemin, Global.SaisieActe3.My.MyProject.Forms.frmSaisieActe.MenuFichierRecent1.Text)
     End Sub
 
-    ' Un fichier déposé sur la fenêtre s'ouvre comme par Ouvrir
-    <Fact>
-    Public Sub GlisserDeposerOuvreLeFichier()
-        Dim f As frmSaisieActe = Demarrer()
-        Dim chemin As String = EcrireRegistre("depose.sz3")
+    ' Valide par leur bouton par défaut les boîtes modales (messages, choix de fichier) que montre
+    ' l'action : le minuteur tourne dans leur boucle modale. Un choix de fichier reçoit le chemin
+    ' donné, en place du nom de même extension qu'il propose.
+    Friend Shared Sub RepondreAuxBoites(ByVal action As Action, Optional ByVal fichier As String = Nothing)
+        Dim minuteur As New Timer With {.Interval = 200}
+        AddHandler minuteur.Tick, Sub()
+                                      For Each boite As Form In Application.OpenForms
+                                          If Not boite.Modal OrElse boite.AcceptButton Is Nothing Then Continue For
+                                          For Each c As Control In boite.Controls
+                                              If fichier IsNot Nothing AndAlso TypeOf c Is ComboBox AndAlso Path.GetExtension(c.Text) = Path.GetExtension(fichier) Then c.Text = fichier
+                                          Next
+                                          boite.AcceptButton.PerformClick()
+                                          Exit For
+                                      Next
+                                  End Sub
+        minuteur.Start()
+        Try
+            action()
+        Finally
+            minuteur.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Sub Deposer(ByVal f As frmSaisieActe, ByVal chemin As String)
         Dim donnees As New DataObject(DataFormats.FileDrop, New String() {chemin})
         Dim depot As New DragEventArgs(donnees, 0, 10, 10, DragDropEffects.Copy, DragDropEffects.Copy)
         GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {depot})
+    End Sub
+
+    ' Un fichier déposé sur la fenêtre s'ouvre comme par Ouvrir, sur sa dernière fiche, que PgDn
+    ' quitte aussitôt ; un second dépôt, fichier ouvert, est refusé et laisse les deux fichiers
+    <Fact>
+    Public Sub GlisserDeposerOuvreLeFichier()
+        Dim f As frmSaisieActe = Demarrer()
+        Dim chemin As String = Path.Combine(sDossier, "depose.sz3")
+        modOutils.EnregistrerFichier(chemin, New String() {EnteteLimoges(), Fiche50(0, "B", 1, "01", 2, "03", 3, "1750", 4, "Pierre", 5, "MARTIN", 31, "M"),
+                                                           Fiche50(0, "B", 1, "02", 2, "03", 3, "1750", 4, "Paul", 5, "MARTIN", 31, "M")}, 2)
+        modDefinition.bFicheValidee = False
+        Deposer(f, chemin)
         Assert.True(modDefinition.BoolFichierOuvert)
-        Assert.Equal(1, modDefinition.NbFiche)
+        Assert.Equal(2, modDefinition.NbFiche)
         Assert.Equal("Limoges", Global.SaisieActe3.My.MyProject.Forms.frmEntete.txtCommune.Text)
         Assert.True(f.MenuFichierFermer.Enabled)
+        Dim fenetre As frmNaissance = Global.SaisieActe3.My.MyProject.Forms.frmNaissance
+        Assert.Equal("Paul", fenetre.txtNPrenomLui.Text)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fenetre, New Object() {New KeyEventArgs(Keys.PageDown)})
+        Assert.Equal(1, modDefinition.NoFicheEnCours)
+        Assert.Equal("Pierre", fenetre.txtNPrenomLui.Text)
+
+        Dim autre As String = EcrireRegistre("autre.sz3")
+        Dim avant() As Byte = File.ReadAllBytes(autre)
+        RepondreAuxBoites(Sub() Deposer(f, autre))
+        Assert.Equal(chemin, modDefinition.NomFichierUtilise)
+        f.MenuFichierFermer.PerformClick()
+        Assert.Equal(avant, File.ReadAllBytes(autre))
+        Assert.Equal(chemin, f.MenuFichierRecent1.Text)
     End Sub
 
     ' Outils > Insee : départements de PosteInsee.bin et communes du département choisi
