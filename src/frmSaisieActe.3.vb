@@ -536,6 +536,7 @@ Partial Public Class frmSaisieActe
         ' Encoding.Default is the system ANSI code page on .NET Framework. Both files are read and
         ' written in it, so accented characters pass through unchanged.
         sr = New StreamReader(FICHIER_S1, System.Text.Encoding.Default)
+        Try
         sw = New StreamWriter(FICHIER_S2, False, System.Text.Encoding.Default)
         ' The input must hold whole records of four lines. If the last record is short, ReadLine
         ' returns Nothing for the missing lines, and that record is not written.
@@ -580,8 +581,10 @@ Partial Public Class frmSaisieActe
                 sw.WriteLine(sDef)
             End If
         Loop
-        sr.Close()
-        sw.Close()
+        Finally
+            sr.Close()
+            If sw IsNot Nothing Then sw.Close()
+        End Try
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
