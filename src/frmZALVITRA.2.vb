@@ -227,9 +227,9 @@ Partial Public Class frmZALVITRA
                         'on écrit dans le fichier sortie
                         ChaineZALVITRA = ChampsBD(1) & "|" & ChampsBD(2)
 
-                        ' Commune match is a substring search. The list item text must contain
-                        ' field 1, a pipe, then field 2 exactly as they appear in the file.
-                        If lstCommune.Items(i).ToString.IndexOf(ChaineZALVITRA) <> -1 Then
+                        ' Prefix match of "INSEE|Name | " against the list entry built by
+                        ' Demarrage, with field 1 and field 2 exactly as they appear in the file.
+                        If lstCommune.Items(i).ToString.StartsWith(ChaineZALVITRA & " | ") Then
 
                             'choix de la zone pour la date de l'acte
                             'pour trier les enregistrements par ordre alphabétique
@@ -353,6 +353,9 @@ Partial Public Class frmZALVITRA
 
                 Catch ex As Exception
                     MsgBox("Erreur dans 'ImprimerPDF' " & ex.Message)
+                    If SR IsNot Nothing Then SR.Close()
+                    If doc IsNot Nothing AndAlso doc.IsOpen() Then doc.Close()
+                    If fsPdf IsNot Nothing Then fsPdf.Close()
                 End Try
 
             Next
@@ -424,9 +427,11 @@ Partial Public Class frmZALVITRA
         End Try
 
 
-        Doc.Close()
+        If Doc IsNot Nothing Then
+            Doc.Close()
 
-        System.Diagnostics.Process.Start("c:\temp\Fichier.pdf")
+            System.Diagnostics.Process.Start("c:\temp\Fichier.pdf")
+        End If
 
     End Sub
     ''' <summary>
@@ -678,6 +683,7 @@ Partial Public Class frmZALVITRA
             Dim i As Integer
             Dim k As Integer
 
+            pgrBar.Minimum = 0
             pgrBar.Value = i
             pgrBar.Refresh()
 
@@ -745,6 +751,8 @@ Partial Public Class frmZALVITRA
             End If
         Catch ex As Exception
             MsgBox("Erreur dans 'ImprimerPDF'" & ex.Message)
+            If SR IsNot Nothing Then SR.Close()
+            If doc IsNot Nothing AndAlso doc.IsOpen() Then doc.Close()
         End Try
 
 
