@@ -375,7 +375,14 @@ Partial Public Class frmZALVITRA
         ' call knows the previous record's commune and household.
         Static AncienneFiche As String = Nothing
         Static AncienneCommune As String = Nothing
+        Static AncienDoc As iTextSharp.text.Document = Nothing
         Dim Fiche_en_cours As String
+
+        If Doc IsNot AncienDoc Then
+            AncienDoc = Doc
+            AncienneFiche = Nothing
+            AncienneCommune = Nothing
+        End If
 
         ' The household key is the text before the first ".". For example, "12.3" and "12.7" both
         ' give "12" and are listed under one household line.
