@@ -17,6 +17,12 @@ Partial Public Class frmZALVITRA
         ' the same town and reference prefix share one heading.
         Static codecommune As String
         Static NomCommuneReprise As String
+        Static DocReprise As iTextSharp.text.Document
+        If DocReprise IsNot Doc Then
+            DocReprise = Doc
+            codecommune = Nothing
+            NomCommuneReprise = Nothing
+        End If
         Dim cote() As String
         ' Only the part before the first "." is used for grouping; "12.3" and "12.7" both give
         ' "12". A reference without "." is taken whole.
