@@ -279,6 +279,8 @@ Partial Public Class frmZALVITRA
             ' deeper folders also match, while the link keeps only the file name.
             For Each fic1 In System.IO.Directory.GetDirectories("C:\wamp\www\genealogie23\PDF")
 
+                Try
+
                 Titre = fic1 & "\index.htm"
 
                 SW = New StreamWriter(Titre, False, System.Text.Encoding.UTF8)
@@ -291,7 +293,7 @@ Partial Public Class frmZALVITRA
 
                 ' Folder names are "Insee-Commune", split at the first "-". "23001-Le-Bourg" gives
                 ' the title "Le-Bourg" and the heading "Le-Bourg  (23001)". A name with no "-"
-                ' makes Substring(0, D) throw, and the empty Catch then ends the loop, skipping
+                ' makes Substring(0, D) throw, and the Catch then reports it and goes on with
                 ' the remaining folders.
                 D = ChaineZALVITRA.IndexOf("-")
                 Titre = ChaineZALVITRA.Substring(D + 1)
@@ -326,6 +328,11 @@ Partial Public Class frmZALVITRA
                 ' each writes its own table rows into the same page.
                 SW.WriteLine(FIN)
                 SW.Close()
+
+                Catch ex As Exception
+                    If SW IsNot Nothing Then SW.Close()
+                    MsgBox("Erreur pour le répertoire '" & fic1 & "' : " & ex.Message)
+                End Try
 
             Next
 
@@ -372,13 +379,12 @@ Partial Public Class frmZALVITRA
         ChaineZALVITRA = NomFichier & "\" & "index_" & Insee & "_" & Commune & ".htm"
         SR = New StreamWriter(ChaineZALVITRA, False, System.Text.Encoding.UTF8)
 
-        ' Replace overwrites the HTML field itself, so the "COMMUNE" and "INSEE" placeholders are
-        ' gone after the first call. A second call in the same session writes the first commune's
-        ' values again.
-        HTML = HTML.Replace("COMMUNE", Commune)
-        HTML = HTML.Replace("INSEE", Insee)
+        ' Replace works on a copy, so the HTML field keeps its "COMMUNE" and "INSEE" placeholders
+        ' for the next call in the same session.
+        Dim Page As String = HTML.Replace("COMMUNE", Commune)
+        Page = Page.Replace("INSEE", Insee)
 
-        SR.WriteLine(HTML)
+        SR.WriteLine(Page)
         SR.Close()
 
         ChaineZALVITRA = "Le fichier générique '" & ChaineZALVITRA & "' a été créé. " & vbCrLf & "Penser à le mettre au bon endroit et à le renommer en 'index.html' "
