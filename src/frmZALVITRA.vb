@@ -171,8 +171,10 @@ Partial Public Class frmZALVITRA
 
         Next
 
-        ChaineZALVITRA = "</tr>"                  ' au cas où la dernière ligne est incomplète
-        SW.WriteLine(ChaineZALVITRA)
+        If (J + 1) Mod NbCol <> 0 Then
+            ChaineZALVITRA = "</tr>"                  ' au cas où la dernière ligne est incomplète
+            SW.WriteLine(ChaineZALVITRA)
+        End If
 
         SW.Close()
 
@@ -437,8 +439,8 @@ Partial Public Class frmZALVITRA
 
                     ChaineZALVITRA = ChampsBD(1) & "|" & ChampsBD(2)
 
-                    ' Substring match of "INSEE|Name" inside the list entry built by Demarrage.
-                    If lstCommune.Items(I).ToString.IndexOf(ChaineZALVITRA) <> -1 Then     ' la commune est bien dans la bonne table (ORA, MAN , MOR, etc)
+                    ' Prefix match of "INSEE|Name | " against the list entry built by Demarrage.
+                    If lstCommune.Items(I).ToString.StartsWith(ChaineZALVITRA & " | ") Then     ' la commune est bien dans la bonne table (ORA, MAN , MOR, etc)
 
                         Select Case type
                             Case "N"
