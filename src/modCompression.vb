@@ -73,7 +73,7 @@ Module modCompression
                     MessageBox.Show("Il s'agit d'un fichier antérieur à la version 3.1.0.0", "Information", _
                     MessageBoxButtons.OK, MessageBoxIcon.Information, _
                     MessageBoxDefaultButton.Button1)
-                    LireAncienFichierSA(nomfichier, toutes_les_fiches, nb_fiche)
+                    If LireAncienFichierSA(nomfichier, toutes_les_fiches, nb_fiche) = -1 Then GoTo suite
                     ' contrôle et mise en conformité de l'ancien fichier
                     For k As Integer = 1 To nb_fiche - 1
                         sfiche = toutes_les_fiches(k).Split(CType(vbTab, Char))
