@@ -77,8 +77,8 @@ Module modEtatCode
             Compteur = NbFiche - 1
         End If
 
-        ReDim rngrecensement(Compteur)
-        ReDim Zone(Compteur)
+        ReDim rngrecensement(Compteur - 1)
+        ReDim Zone(Compteur - 1)
 
         'Détermine le nom proposé du fichier état.
         'en fonction du type d'état demandé.
@@ -152,6 +152,7 @@ Module modEtatCode
                 Exit Sub
             End Try
 
+            Try
             ' The header opens the outer document group that the final "}" closes. The \f1 entry
             ' of the font table and the order of the colour table are what the \cf1\b\f1 and
             ' \cf0\b0\f0 codes in the Etat functions refer to.
@@ -293,7 +294,7 @@ Module modEtatCode
             End If
 
             'Parcours les tableaux triés dans l'ordre croissant
-            For j As Integer = 0 To Compteur
+            For j As Integer = 0 To Compteur - 1
 
                 ' After the sort, rngrecensement(j) gives the record number in ToutesLesFiches for
                 ' the j-th position in output order.
@@ -498,8 +499,10 @@ Module modEtatCode
             End If
 
 
-            ' Close flushes the buffered output; the file is complete only after this call.
-            fichier_etat.Close()
+            Finally
+                ' Close flushes the buffered output; the file is complete only after this call.
+                fichier_etat.Close()
+            End Try
 
             Chaine = "Le fichier '" + nom_bnp_etat_save + "' a été créé."
             MessageBox.Show(Chaine, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
