@@ -15,9 +15,9 @@ Module modExemples
         Dim ver As Version = Environment.Version
         Console.WriteLine("Version Framework = {0}", ver)
         Dim ligneCmd As String = Environment.GetCommandLineArgs()(0)
-        ' The path needs a backslash, because LastIndexOf returns -1 otherwise and Substring
-        ' throws. Example: "C:\Prog\App.exe" gives "C:\Prog".
-        Dim RepertExe As String = ligneCmd.Substring(0, ligneCmd.LastIndexOf("\"c))
+        ' A bare name with no backslash gives an empty string.
+        ' Example: "C:\Prog\App.exe" gives "C:\Prog".
+        Dim RepertExe As String = ligneCmd.Substring(0, Math.Max(0, ligneCmd.LastIndexOf("\"c)))
         Console.WriteLine("Le repertoire courant est : {0}", Environment.CurrentDirectory)
         Console.WriteLine("Repertoire systeme = {0}", Environment.SystemDirectory)
         Console.WriteLine("Nom utilisateur = {0}", Environment.UserName)
