@@ -48,7 +48,7 @@ Partial Module modExportImport
             End If
 
             ' A line whose first field matches no marriage label is skipped here, with no message,
-            ' and is not counted.
+            ' and is counted as rejected.
             If type_acte_SA <> Nothing Then
                 If nb_champs <> nbchamps_ligne_ref Or String.Compare(type_acte_SA, Nothing) = 0 Then
                     Chaine = "La " & (compt_bonneligne + 1).ToString & "ème ligne du fichier importé n'est pas conforme" & vbCrLf
@@ -150,6 +150,9 @@ Partial Module modExportImport
                     ' is Fiche as it stands then, not the raw imported line.
                     ToutesLesFiches(NoFicheEnCours) = String.Join(vbTab, Fiche)
                 End If
+            Else
+                compt_bonneligne += 1
+                compt_mauvaise += 1
             End If
         Loop
 
