@@ -188,7 +188,7 @@ Partial Module modExportImport
         NbActesTotal = 0 : NbNaissances = 0 : NbMariages = 0 : NbDeces = 0 : NbRecensements = 0 : NbControleActe = 0 : NbNotarieDivers = 0 : NbNotariePartage = 0 : NbMarChammont = 0 : NbMarContrat = 0
 
         'On cartographie les fiches par type
-        For i = 0 To NbFiche
+        For i = 1 To NbFiche
             Fiche = ToutesLesFiches(i).Split(vbTab)
             ' Comparisons are case-sensitive, which is why both "b" and "B" are listed.
             If Fiche(0) = "b" Or Fiche(0) = "B" Or Fiche(0) = "N" Or Fiche(0) = "R" Or Fiche(0) = "Z" Then
@@ -269,7 +269,7 @@ Partial Module modExportImport
         ' Builds a placeholder name, then the Select below swaps ".sz3" for the export suffix.
         ' "Paroisse.sz3" with dates 1700 and 1750 becomes
         ' "Paroisse#UVWXYZ_1700_1750#Export_Naissance_Nimegue.txt".
-        NomFichier = NomFichier.Replace(".sz3", "#UVWXYZ_" + DateMin + "_" + DateMax + "#.sz3")
+        NomFichier = Strings.Replace(NomFichier, ".sz3", "#UVWXYZ_" + DateMin + "_" + DateMax + "#.sz3", 1, -1, CompareMethod.Text)
 
         'Section propre au contexte
         Select Case type
