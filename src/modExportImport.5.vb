@@ -54,21 +54,21 @@ Partial Module modExportImport
         ficheNMDNimegue(27) = ficheNMDNimegue(27).Trim(New Char() {" "c, "."c, ","c, ";"c})
         modOutils.EffacerDoublesEspaces(ficheNMDNimegue(27))
         s_Temoins = ""
-        ' The second witness is added only inside this block. If only the second witness is filled
-        ' in, no witness note is written at all.
+        ' The second witness is added independently of the first, so a witness note is written
+        ' when either witness is filled in.
         If fichebd(28) <> "" Or fichebd(27) <> "" Then
             s_Temoins = "Autres(s) témoin(s): " & fichebd(28) & " " & fichebd(27)
             If fichebd(39) <> "" Then s_Temoins = s_Temoins & " (" & fichebd(39) & ")"
-            If fichebd(30) <> "" Or fichebd(29) <> "" Then
-                s_Temoins = s_Temoins & ", " & fichebd(30) & " " & fichebd(29)
-                If fichebd(40) <> "" Then s_Temoins = s_Temoins & " (" & fichebd(40) & ")"
-                ' With two witnesses the segment ends in ". §", for example "Autres(s) témoin(s):
-                ' Jean Dupont, Pierre Martin. §". With one witness there is no period before the
-                ' "§".
-                s_Temoins = s_Temoins & ". "
-            End If
-            s_Temoins = s_Temoins & "§" ' Pour separer chaque note
         End If
+        If fichebd(30) <> "" Or fichebd(29) <> "" Then
+            s_Temoins = s_Temoins & ", " & fichebd(30) & " " & fichebd(29)
+            If fichebd(40) <> "" Then s_Temoins = s_Temoins & " (" & fichebd(40) & ")"
+            ' With two witnesses the segment ends in ". §", for example "Autres(s) témoin(s):
+            ' Jean Dupont, Pierre Martin. §". With one witness there is no period before the
+            ' "§".
+            s_Temoins = s_Temoins & ". "
+        End If
+        If s_Temoins <> "" Then s_Temoins = s_Temoins & "§" ' Pour separer chaque note
         s_Minute = ""
         ' Field 44 is labelled "Evaluation date" here, while field 42 is the real date. Each note
         ' segment ends with "§" so the segments stay separable.
@@ -391,12 +391,14 @@ Partial Module modExportImport
             If fichebd(21) = "" And fichebd(43) <> "" Then s_Photo = "Photo : " & fichebd(43) & ".§"
             ' Cas où les 2 champs Photo A.D. et Photo N°2 contiennent une valeur
             If fichebd(21) <> "" And fichebd(43) <> "" Then s_Photo = "Photo : " & fichebd(21) & ", " & fichebd(43) & ".§"
-            ' The photo segment ends in ".§". No trailing-"§" removal follows for census entries,
-            ' so a note ending with a photo keeps its final "§".
+            ' The photo segment ends in ".§". The final "§" is removed after the trim below.
+            If ficheNMDNimegue(62) <> "" And Not ficheNMDNimegue(62).EndsWith(". ") Then ficheNMDNimegue(62) &= ". "
             ficheNMDNimegue(62) = ficheNMDNimegue(62) & s_Photo
         End If
         ficheNMDNimegue(62) = ficheNMDNimegue(62).Trim(New Char() {" "c, "."c, ","c, ";"c})
         modOutils.EffacerDoublesEspaces(ficheNMDNimegue(62))
+        ' Suppression dernier "§"
+        If (ficheNMDNimegue(62).Length > 0) AndAlso (ficheNMDNimegue(62).Chars(ficheNMDNimegue(62).Length - 1) = "§"c) Then ficheNMDNimegue(62) = ficheNMDNimegue(62).Remove(ficheNMDNimegue(62).Length - 1, 1)
         ficheNMDNimegue(63) = "0" '          toujours = "0"
     End Sub
 
