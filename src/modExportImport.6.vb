@@ -345,6 +345,12 @@ Partial Module modExportImport
         ' The file must contain at least one line, which is the header naming the record type in
         ' its first field.
         Chaine = StreamFsaIn.ReadLine
+        If Chaine Is Nothing Then
+            StreamFsaIn.Close()
+            Chaine = "La conversion SA->Nimegue est annulée !"
+            MessageBox.Show(Chaine, "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         sChamps = Chaine.Split(CType(";", Char))
 
         '--> Test si format adapté au type d'acte choisi
