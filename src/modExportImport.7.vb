@@ -44,9 +44,9 @@ Partial Module modExportImport
             ' Any other value leaves the act type empty, but the line is still counted and
             ' written.
             If String.Compare(sChamps(0), "Bapteme") = 0 Then TypeActeNMDNimegue = "Baptême"
-            ' A lowercase "bapteme" is written lowercase, unlike the other lowercase spellings,
-            ' which map to a capitalised type.
-            If String.Compare(sChamps(0), "bapteme") = 0 Then TypeActeNMDNimegue = "baptême"
+            ' A lowercase "bapteme" maps to the capitalised type, like the other lowercase
+            ' spellings.
+            If String.Compare(sChamps(0), "bapteme") = 0 Then TypeActeNMDNimegue = "Baptême"
             If String.Compare(sChamps(0), "Naissance") = 0 Then TypeActeNMDNimegue = "Naissance"
             If String.Compare(sChamps(0), "Reconnaissance") = 0 Then TypeActeNMDNimegue = "Reconnaissance"
             If String.Compare(sChamps(0), "Divers Naissance") = 0 Then TypeActeNMDNimegue = "Divers Naissance"
