@@ -98,6 +98,7 @@ Partial Module modExportImport
                 If sChamps(8) = "" And sChamps(9) <> "" Then sPhotos = "Photo : " & sChamps(9) & "."
                 ' When both photos are present, sChamps(9) is listed before sChamps(8).
                 If sChamps(8) <> "" And sChamps(9) <> "" Then sPhotos = "Photo : " & sChamps(9) & ", " & sChamps(8) & "." & "§"
+                If ficheNMDNimegue(62) <> "" And Not ficheNMDNimegue(62).EndsWith(". ") Then ficheNMDNimegue(62) &= ". "
                 ficheNMDNimegue(62) &= sPhotos
             End If
 
