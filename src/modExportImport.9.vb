@@ -31,6 +31,7 @@ Partial Module modExportImport
         End If
 
         sr = New IO.StreamReader(NomFichier, System.Text.Encoding.Default)
+        Try
 
         ' ****** Gestion de la création d'un nouveau fichier pour l'insertion des nouvelles fiches
         If BoolFichierOuvert = False Then
@@ -72,6 +73,7 @@ Partial Module modExportImport
         Else
             'Sauvegarde des premières données du fichier à importer dans une table temporaire.
             Chaine = sr.ReadLine()
+            If Chaine Is Nothing Then Exit Sub
             tchamps = Chaine.Split(";")
 
             ' *****=================================================================================================
@@ -132,8 +134,10 @@ Partial Module modExportImport
                 End If
         End Select
 
-        bImportation = False
-        sr.Close()
+        Finally
+            bImportation = False
+            sr.Close()
+        End Try
 
         '   On affiche la fiche suivante 
         ChoixAffichageFiche(NbFiche)
