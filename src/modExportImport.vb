@@ -137,7 +137,7 @@ Partial Module modExportImport
         ' is written. With a source "Reg.sz3", dates Min and Max and 42 births, the path goes
         ' Reg#UVWXYZ_Min_Max#.sz3, then Reg#UVWXYZ_Min_Max#SA_Export_Naissance.txt, then
         ' Reg#42_Min_Max#SA_Export_Naissance.txt.
-        nomfic_Sortie = nomfic_Sortie.Replace(".sz3", "#UVWXYZ_" & sDateMin & "_" & sDateMax & "#.sz3")
+        nomfic_Sortie = IO.Path.ChangeExtension(nomfic_Sortie, Nothing) & "#UVWXYZ_" & sDateMin & "_" & sDateMax & "#.sz3"
         Select Case cas
             Case 1
                 nomfic_Sortie = nomfic_Sortie.Replace(".sz3", "SA_Export_Naissance.txt")
@@ -234,19 +234,18 @@ Partial Module modExportImport
         Try
             ' MoveFile without overwrite raises IOException when the target exists. The handler
             ' then deletes the old file and moves again, so an earlier export with the same count
-            ' and date range is replaced. The Finally message is shown on both paths.
+            ' and date range is replaced. The message after the Try is shown on both paths.
             My.Computer.FileSystem.MoveFile(nomfic_Sortie, nomfic_Sortie_f)    'conversion et rangement au bon endroit
         Catch ex As System.IO.IOException
             Chaine = nomfic_Sortie_f & " : ce fichier existe déjà et il sera écrasé..."
             MessageBox.Show(Chaine, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
             My.Computer.FileSystem.DeleteFile(nomfic_Sortie_f)    'suppression du fichier s'il existe déjà
             My.Computer.FileSystem.MoveFile(nomfic_Sortie, nomfic_Sortie_f)    'conversion et rangement au bon endroit
-        Finally
-            Chaine = "Le fichier exportation dont le nom complet est :" & vbNewLine & nomfic_Sortie_f & vbNewLine
-            Chaine &= "a bien été créé." & vbNewLine
-            Chaine &= "Il contient " & nbfiche.ToString & " fiches."
-            MessageBox.Show(Chaine, "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
+        Chaine = "Le fichier exportation dont le nom complet est :" & vbNewLine & nomfic_Sortie_f & vbNewLine
+        Chaine &= "a bien été créé." & vbNewLine
+        Chaine &= "Il contient " & nbfiche.ToString & " fiches."
+        MessageBox.Show(Chaine, "", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
     ''' <summary>
     ''' Writes one line per birth-type record from index 1 on and skips other codes. It returns the
