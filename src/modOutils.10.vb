@@ -84,12 +84,13 @@ Module modOutils
                         Exit Select
                     End If
                     Select Case frmMariage.txtMTypeActe.SelectedIndex
-                        ' With nothing chosen, only a message is shown. Valid is not changed and
+                        ' With nothing chosen, a message is shown and Valid is set to False.
                         ' Fiche(0) stays empty, so the spouse presence check further down does not
                         ' run.
                         Case -1
                             'rien de choisi --> erreur
                             MessageBox.Show("Le type d'acte n'a pas été choisi !", "Attention")
+                            Valid = False
                         Case 0
                             Fiche(n) = "M"
                         Case 1
