@@ -41,10 +41,11 @@ Partial Module modOutils
 
                 Case 0 'type d'acte
                     Select Case frmDeces.txtDTypeActe.SelectedIndex
-                        ' With no type chosen only a message appears. bOK is left unchanged and
-                        ' Fiche(0) stays empty, so the presence check after the loop is skipped.
+                        ' With no type chosen a message appears and bOK is cleared. Fiche(0)
+                        ' stays empty, so the presence check after the loop is skipped.
                         Case -1
                             MessageBox.Show("Le type d'acte n'a pas été choisi !", "Attention")
+                            bOK = False
                         Case 0
                             Fiche(i) = "S"
                         Case 1
