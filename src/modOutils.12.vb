@@ -47,10 +47,11 @@ Partial Module modOutils
 
                 Case 0
                     Select Case frmNotaire1.txtN1TypeActe.SelectedIndex
-                        ' An unselected deed type only shows a message. erreur is left unchanged
-                        ' and slot 0 stays empty.
+                        ' An unselected deed type shows a message and sets erreur to False;
+                        ' slot 0 stays empty.
                         Case -1
                             MessageBox.Show("Le type d'acte n'a pas été choisi !", "Attention")
+                            erreur = False
                         ' Index 0 to 4 gives "N10" to "N14"; any other index leaves slot 0 empty.
                         Case 0
                             Fiche(i) = "N10"
