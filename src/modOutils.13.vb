@@ -61,6 +61,7 @@ Partial Module modOutils
                     Select Case frmNotaire2.txtN2TypeActe.SelectedIndex
                         Case -1
                             MessageBox.Show("Le type d'acte n'a pas été choisi !", "Attention")
+                            Trouve = False
                         Case 0
                             Fiche(i) = "N20"
                         Case 1
@@ -308,7 +309,7 @@ Partial Module modOutils
                     Fiche(i) = frmRecensement.txtReHameau.Text
 
                 Case 23 'Numéro maison
-                    TraiterValiderChampPrenom(frmRecensement.txtReNumeroMaison, sErreur)
+                    If TraiterValiderChampPrenom(frmRecensement.txtReNumeroMaison, sErreur) = False Then Trouve = False
                     Fiche(i) = frmRecensement.txtReNumeroMaison.Text
 
                 Case 24 'Ménage
@@ -470,7 +471,7 @@ Partial Module modOutils
         sender.Text = Chaine
 
         'Gestion du sexe des personnes
-        If TraiterValiderChampSexe = True And Chaine <> "M" And Chaine <> "F" And Chaine <> "?" Then
+        If TraiterValiderChampSexe = False Or (Chaine <> "M" And Chaine <> "F" And Chaine <> "?") Then
             sender.ForeColor = Color.Red
             Chaine = "Les seuls caractères autorisés sont : M, F ou ?"
             erreur.SetError(sender, Chaine)
