@@ -272,13 +272,12 @@ Partial Module modOutils
 
                 ' The two-word titles are single tokens at this point because of the underscore
                 ' join above.
-                tabLib = Chaine.Split(" ")
+                tabLib = Chaine.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                 tf = UBound(tabLib)
                 For i = 0 To tf
                     tabLib(i) = tabLib(i).ToLower
-                    ' Substring(0, 1) throws on an empty token. An empty token can remain when
-                    ' three or more spaces were typed, and the Catch then makes the whole call
-                    ' return False.
+                    ' Substring(0, 1) throws on an empty token. Empty tokens from runs of spaces
+                    ' are dropped by the split above.
                     ch1 = tabLib(i).Substring(0, 1).ToUpper
                     ch2 = tabLib(i).Substring(1).ToLower
                     tabLib(i) = ch1 + ch2
@@ -427,9 +426,10 @@ Partial Module modOutils
             ' Notes keep their own casing and skip the name rules. Only these two replacements
             ' apply before the check.
             If cas = "NOTE" Then
-                ' "+" is turned into "†", which the NOTE list accepts. "&" is spelled out as "et".
+                ' "+" is turned into "†", which the NOTE list accepts. "&" is spelled out as "et"
+                ' unless cheminphoto is True.
                 Chaine = Chaine.Replace("+", "†")
-                Chaine = Chaine.Replace("&", "et")
+                If Not cheminphoto Then Chaine = Chaine.Replace("&", "et")
             End If
 
             ' Whitelist check: the first character not listed makes the result False. Letters
@@ -515,8 +515,8 @@ Partial Module modOutils
             Next i
             TraiterChampsPPN = True
         Catch
-            ' Any exception raised during cleaning, such as an empty first-name token, is reported
-            ' as invalid input rather than propagated.
+            ' Any exception raised during cleaning is reported as invalid input rather than
+            ' propagated.
             TraiterChampsPPN = False
         End Try
     End Function
