@@ -241,12 +241,12 @@ Partial Module modOutils
 		
 		For i = 1 To NbFiche
 			Fiche = ToutesLesFiches(i).Split(vbTab)
-			' Field 3 is compared unconverted, unlike the Gregorian years in Statistique. With no
-			' records, the results are "10000" and "-10000".
-			If Fiche(3) < mini Then
+			' Field 3 is compared as a number without Gregorian conversion, unlike the Gregorian
+			' years in Statistique. With no records, the results are "10000" and "-10000".
+			If Val(Fiche(3)) < Val(mini) Then
 				mini = Fiche(3)
 			End If
-			If Fiche(3) > maxi Then
+			If Val(Fiche(3)) > Val(maxi) Then
 				maxi = Fiche(3)
 			End If
 			
