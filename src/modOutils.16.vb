@@ -130,7 +130,7 @@ Partial Module modOutils
         If nomchemin.Length <> 0 Then
             If nomchemin.Last <> "\" Then nomchemin = nomchemin & "\"
         End If
-        If (ficimage.Contains(".JPG")) = False And (ficimage.Contains(".jpg")) = False Then ficimage = ficimage & ".jpg"
+        If Path.GetExtension(ficimage).Length = 0 Then ficimage = ficimage & ".jpg"
         ficimage = nomchemin & ficimage
         fiInfo = New FileInfo(ficimage)
 
