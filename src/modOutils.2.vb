@@ -79,17 +79,16 @@ Partial Module modOutils
         End If
 
         If iRep = 1 Then
-            ' The .sz3 name is derived from NomFichierUtilise, not from nom_fichier. For example,
-            ' "registre.sa3" gives "registre.sz3" in the same folder.
-            FichierSz3 = New FileInfo(NomFichierUtilise)
-            ' Replace is case-sensitive and hits every ".sa3" in the name. With "REG.SA3" the name
-            ' is left unchanged, so the File.Exists test below finds the source file itself and
-            ' the open is refused.
-            NomFichierUtilise = FichierSz3.DirectoryName & "\" & FichierSz3.Name.Replace(".sa3", ".sz3")
-            nom_fichier = NomFichierUtilise ' nom_fichier determine NomFichierUtilise dans charger fichier sa3
+            ' The .sz3 name is derived from nom_fichier, which the main window passes as
+            ' NomFichierUtilise itself. For example, "registre.sa3" gives "registre.sz3" in the
+            ' same folder.
+            FichierSz3 = New FileInfo(nom_fichier)
+            ' Replace ignores case and hits every ".sa3" in the name. With "REG.SA3" the new name
+            ' is "REG.sz3".
+            nom_fichier = FichierSz3.DirectoryName & "\" & VB.Replace(FichierSz3.Name, ".sa3", ".sz3", 1, -1, VB.CompareMethod.Text)
 
             ' recalcule avec le bon nom de fichier
-            FichierSz3 = New FileInfo(NomFichierUtilise)
+            FichierSz3 = New FileInfo(nom_fichier)
 
             'le fichier .sa3 a l'ancin format donc pas de fichier à lire.
             ' juste afficher  une information
@@ -108,7 +107,7 @@ Partial Module modOutils
 
             ' An existing .sz3 is never overwritten. The user has to open that file directly, and
             ' this call returns -1.
-            If File.Exists(NomFichierUtilise) Then
+            If File.Exists(nom_fichier) Then
                 Chaine = "Attention ce fichier a déjà était mis à jour de la nouvelle version." & vbCrLf
                 Chaine = Chaine & "Il vous faut maintenant ouvrir le fichier :" & vbCrLf
                 Chaine = Chaine & "'" & FichierSz3.Name & "' situé dans le dossier '" & FichierSz3.DirectoryName & "'." & vbCrLf & vbCrLf
@@ -119,7 +118,7 @@ Partial Module modOutils
             End If
 
             ' cree le fichier sz3 avec l'ancien contenu
-            EnregistrerFichier(NomFichierUtilise, toutes_les_fiches, nb_fiche)
+            EnregistrerFichier(nom_fichier, toutes_les_fiches, nb_fiche)
 
         Else
             FichierSz3 = FichierSa3
@@ -215,7 +214,7 @@ Partial Module modOutils
 
         If iRep = 1 Then
             FichierSz3 = New FileInfo(NomFichierUtilise)
-            NomFichierUtilise = FichierSz3.DirectoryName & "\" & FichierSz3.Name.Replace(".sa3", ".sz3")
+            NomFichierUtilise = FichierSz3.DirectoryName & "\" & VB.Replace(FichierSz3.Name, ".sa3", ".sz3", 1, -1, VB.CompareMethod.Text)
             nom_fichier = NomFichierUtilise ' nom_fichier determine NomFichierUtilise dans charger fichier sa3
 
             ' recalcule avec le bon nom de fichier
@@ -492,8 +491,8 @@ Partial Module modOutils
         For i = 0 To NbCommune
             Chaine = sbLecture.ReadLine()
             ' Spaces are trimmed before the empty test, so a line of spaces ends the read. At end
-            ' of file ReadLine returns Nothing, and Trim throws.
-            Chaine = Chaine.Trim(" "c)
+            ' of file ReadLine returns Nothing, which also ends the read.
+            Chaine = VB.Trim(Chaine)
             If Chaine = "" Then
                 Chaine = "Problème pendant la lecture du fichier : '" & loFichier & "'"
 
@@ -534,7 +533,7 @@ Partial Module modOutils
             frmSaisieActe.MenuOutilsInsee.Enabled = False
             Exit Sub
         Else
-            fichier = File.Open(loFichier, FileMode.Open)
+            fichier = File.Open(loFichier, FileMode.Open, FileAccess.Read, FileShare.Read)
             sbLecture = New BinaryReader(fichier)
         End If
 
