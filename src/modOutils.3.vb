@@ -305,7 +305,7 @@ TriDico:
                 nbDico = iNbDicoNom
         End Select
 
-        If ExisteMotsDicos(mot) Then
+        If ExisteMotsDicos(mot, nodico) Then
             Chaine = "Ce terme '" & mot & "' est déjà connu du dictionnaire !"
             MessageBox.Show(Chaine, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -426,13 +426,14 @@ TriDico:
     ''' Indique si le mot existe dans le dictionnaire en cours
     ''' </summary>
     ''' <param name="mot">Mot recherché</param>
-    Public Function ExisteMotsDicos(ByVal mot As String) As Boolean
-        Dim noDico, nbDico, k As Integer
+    ''' <param name="noDico">Dictionnaire cherché (0, 1 ou 2) ; par défaut celui en cours</param>
+    Public Function ExisteMotsDicos(ByVal mot As String, Optional ByVal noDico As Integer = -1) As Boolean
+        Dim nbDico, k As Integer
         Dim bExiste As Boolean = False
 
-        noDico = iDicoInUse
+        If noDico = -1 Then noDico = iDicoInUse
 
-        Select Case iDicoInUse
+        Select Case noDico
             Case 0
                 nbDico = iNbDicoGene
             Case 1
