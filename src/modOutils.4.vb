@@ -158,15 +158,17 @@ Partial Module modOutils
                 frmRecensement.Visible = True
                 frmRecensement.txtReRefPhoto.Focus()
 
-            ' An unknown code drops one from the count and shows the previous record instead,
-            ' repeating downward while codes stay unknown.
+            ' An unknown code cuts the count back to the records before it and shows the previous
+            ' record instead, repeating downward while codes stay unknown.
             Case Else
                 Chaine = "La fiche " & nofiche.ToString & " commence par un code inconnu !" & vbNewLine
                 Chaine &= "La structure du fichier semble corrompue, en conséquence" & vbNewLine
                 Chaine &= "la lecture du fichier va s'interrompre ici." & vbNewLine
-                MessageBox.Show(Chaine, "Information", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-                NbFiche -= 1
-                ChoixAffichageFiche(nofiche - 1)
+                MessageBox.Show(Chaine, "Information", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+                NbFiche = nofiche - 1
+                If nofiche > 1 Then
+                    ChoixAffichageFiche(nofiche - 1)
+                End If
         End Select
     End Sub
 
@@ -233,17 +235,17 @@ Partial Module modOutils
         If FicheEntete(37).IndexOf("$") >= 0 Then ' pour les savants...
             frmEntete.txtEPenseBete.Text = FicheEntete(37).Replace("$", vbNewLine)
         End If
-        ' Both $ and § stand for a line break, but this test runs last, so when both occur only §
-        ' is turned into a break.
+        ' Both $ and § stand for a line break; this test works on the text already converted, so
+        ' both are turned into breaks.
         If FicheEntete(37).IndexOf("§") >= 0 Then ' pour les ignorants...
-            frmEntete.txtEPenseBete.Text = FicheEntete(37).Replace("§", vbNewLine)
+            frmEntete.txtEPenseBete.Text = frmEntete.txtEPenseBete.Text.Replace("§", vbNewLine)
         End If
         frmEntete.txtENoteGenerale.Text = FicheEntete(41)   'Affiche Notes de Relevé ou générale 
         If FicheEntete(41).IndexOf("$") >= 0 Then ' pour les savants...
             frmEntete.txtENoteGenerale.Text = FicheEntete(41).Replace("$", vbNewLine)
         End If
         If FicheEntete(41).IndexOf("§") >= 0 Then ' pour les ignorants...
-            frmEntete.txtENoteGenerale.Text = FicheEntete(41).Replace("§", vbNewLine)
+            frmEntete.txtENoteGenerale.Text = frmEntete.txtENoteGenerale.Text.Replace("§", vbNewLine)
         End If
     End Sub
 
