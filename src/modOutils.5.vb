@@ -131,7 +131,7 @@ Partial Module modOutils
                         frmNaissance.txtNNoteGene.Text = Fiche(i).Replace("$", vbCrLf)
                     End If
                     If Fiche(i).IndexOf("§") >= 0 Then
-                        frmNaissance.txtNNoteGene.Text = Fiche(i).Replace("§", vbCrLf)
+                        frmNaissance.txtNNoteGene.Text = frmNaissance.txtNNoteGene.Text.Replace("§", vbCrLf)
                     End If
                 Case 42 ' date réelle
                     frmNaissance.txtNDateReelle.Text = Fiche(i)
