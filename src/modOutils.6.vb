@@ -193,7 +193,7 @@ Partial Module modOutils
                         frmMariage.txtMNoteGene.Text = Fiche(i).Replace("$", ChrW(13) & ChrW(10))
                     End If
                     If Fiche(i).IndexOf("§") >= 0 Then
-                        frmMariage.txtMNoteGene.Text = Fiche(i).Replace("§", ChrW(13) & ChrW(10))
+                        frmMariage.txtMNoteGene.Text = frmMariage.txtMNoteGene.Text.Replace("§", ChrW(13) & ChrW(10))
                     End If
 
                 Case 42
