@@ -145,7 +145,7 @@ Partial Module modOutils
                     ' A record is one tab-separated line, so the note stores line breaks as "$" or
                     ' "§". Both are turned back into real line breaks here.
                     If Fiche(k).IndexOf("$") >= 0 Then frmDeces.txtDNoteGene.Text = Fiche(k).Replace("$", vbNewLine)
-                    If Fiche(k).IndexOf("§") >= 0 Then frmDeces.txtDNoteGene.Text = Fiche(k).Replace("§", vbNewLine)
+                    If Fiche(k).IndexOf("§") >= 0 Then frmDeces.txtDNoteGene.Text = frmDeces.txtDNoteGene.Text.Replace("§", vbNewLine)
                 Case 42
                     frmDeces.txtDDateReelle.Text = Fiche(k)
                 Case 43
@@ -318,7 +318,7 @@ Partial Module modOutils
                 Case 41
                     frmNotaire3.txtN3NoteGene.Text = Fiche(k)
                     If Fiche(k).IndexOf("$") >= 0 Then frmNotaire3.txtN3NoteGene.Text = Fiche(k).Replace("$", vbNewLine)
-                    If Fiche(k).IndexOf("§") >= 0 Then frmNotaire3.txtN3NoteGene.Text = Fiche(k).Replace("§", vbNewLine)
+                    If Fiche(k).IndexOf("§") >= 0 Then frmNotaire3.txtN3NoteGene.Text = frmNotaire3.txtN3NoteGene.Text.Replace("§", vbNewLine)
                 Case 42
                     frmNotaire3.txtN3NatureMinute.Text = Fiche(k)
                 Case 43
@@ -358,7 +358,7 @@ Partial Module modOutils
                     frmNotaire3.txtN3CheminPhoto.ForeColor = Color.Red
                 End If
             End If
-            Call Visibilite_Menus_Fichier_Outils(TypeActe.FicheDeces)
+            Call Visibilite_Menus_Fichier_Outils(TypeActe.FicheNotaire3)
             bFicheValidee = False
         End If
 
