@@ -137,14 +137,14 @@ Partial Module modOutils
                     frmNotaire1.txtN1NoteT4.Text = Fiche(i)
                 Case 41 ' Note zone Générale
                     frmNotaire1.txtN1NoteGene.Text = Fiche(i)
-                    ' $ and § both stand for a saved line break. Each Replace starts again from
-                    ' the raw field, so when both markers are present the § pass runs last and
-                    ' sets the shown text.
+                    ' $ and § both stand for a saved line break. The § pass works on the text
+                    ' left by the $ pass, so when both markers are present both become line
+                    ' breaks.
                     If Fiche(i).IndexOf("$") >= 0 Then ' Retour à la ligne sauvegardé par un $
                         frmNotaire1.txtN1NoteGene.Text = Fiche(i).Replace("$", vbCrLf)
                     End If
                     If Fiche(i).IndexOf("§") >= 0 Then ' Retour à la ligne sauvegardé par un §
-                        frmNotaire1.txtN1NoteGene.Text = Fiche(i).Replace("§", vbCrLf)
+                        frmNotaire1.txtN1NoteGene.Text = frmNotaire1.txtN1NoteGene.Text.Replace("§", vbCrLf)
                     End If
                 Case 42 ' Nature Minute
                     frmNotaire1.txtN1NatureMinute.Text = Fiche(i)
@@ -340,12 +340,12 @@ Partial Module modOutils
                 Case 41 ' Note zone Générale
                     frmNotaire2.txtN2NoteGene.Text = Fiche(i)
                     ' $ and § both stand for a saved line break. When both are present, the § pass
-                    ' runs last from the raw field and sets the shown text.
+                    ' works on the text left by the $ pass, so both become line breaks.
                     If Fiche(i).IndexOf("$") >= 0 Then ' Retour à la ligne sauvegardé par un $
                         frmNotaire2.txtN2NoteGene.Text = Fiche(i).Replace("$", vbCrLf)
                     End If
                     If Fiche(i).IndexOf("§") >= 0 Then ' Retour à la ligne sauvegardé par un §
-                        frmNotaire2.txtN2NoteGene.Text = Fiche(i).Replace("§", vbCrLf)
+                        frmNotaire2.txtN2NoteGene.Text = frmNotaire2.txtN2NoteGene.Text.Replace("§", vbCrLf)
                     End If
                 Case 42 ' Nature Minute
                     frmNotaire2.txtN2NatureMinute.Text = Fiche(i)
