@@ -46,11 +46,12 @@ Partial Module modOutils
                     Select Case x
                         Case 0 'type acte
                             Select Case .txtNTypeActe.SelectedIndex
-                                ' A missing type only shows a message and does not set result to
-                                ' False. Fiche(0) then stays "", so the person check below is
+                                ' A missing type shows a message and sets result to False.
+                                ' Fiche(0) then stays "", so the person check below is
                                 ' skipped.
                                 Case -1
                                     MessageBox.Show("Le type d'acte n'a pas été choisi !", "Attention")
+                                    result = False
                                 Case 0
                                     Fiche(x) = "B"
                                 Case 1
