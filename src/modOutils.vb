@@ -196,7 +196,7 @@ Partial Module modOutils
         ' All four slots are always written, empty ones as empty elements, so the reader finds
         ' every FichierRecent node.
         For i = 0 To 3
-            Chaine = "      <FichierRecent" & (i + 1).ToString & ">" & iniFic1234(i) & "</FichierRecent" & (i + 1).ToString & ">"
+            Chaine = "      <FichierRecent" & (i + 1).ToString & ">" & System.Security.SecurityElement.Escape(iniFic1234(i)) & "</FichierRecent" & (i + 1).ToString & ">"
             fichier.WriteLine(Chaine)
         Next
         Chaine = "   </FichiersRecents>"
@@ -240,13 +240,13 @@ Partial Module modOutils
         fichier.WriteLine(Chaine)
         Chaine = ""
         If sDirPhoto <> "" Then
-            Chaine = sDirPhoto
+            Chaine = System.Security.SecurityElement.Escape(sDirPhoto)
         End If
         Chaine = "      <DirPhotos>" & Chaine & "</DirPhotos>"
         fichier.WriteLine(Chaine)
         Chaine = ""
         If sDirFichierSA <> "" Then
-            Chaine = sDirFichierSA
+            Chaine = System.Security.SecurityElement.Escape(sDirFichierSA)
         End If
         Chaine = "      <DirFichierSA>" & Chaine & "</DirFichierSA>"
         fichier.WriteLine(Chaine)
