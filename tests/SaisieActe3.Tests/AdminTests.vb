@@ -219,6 +219,10 @@ Public Class AdminTests
         Assert.Equal("DUPONT", fiche(11))
         Assert.Equal("Autres(s) témoin(s): TEMOIN Paul§N° acte : 12.§Note libre", fiche(28))
         Assert.Equal("0", fiche(29))
+        ' Le second témoin seul est exporté aussi
+        img(27) = "" : img(28) = "" : img(29) = "Pierre" : img(30) = "SECOND"
+        Appeler(m, "Exporter_Nimegue_Naissance", New Object() {img})
+        Assert.Equal("SECOND Pierre. §N° acte : 12.§Note libre", CType(Lire(m, "ficheNMDNimegue"), String())(28))
     End Sub
 
     <Fact>

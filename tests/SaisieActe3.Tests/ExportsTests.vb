@@ -137,6 +137,18 @@ Public Class ExportsTests
         Assert.Equal(a, ToutesLesFiches(1))
         Assert.Equal(b, ToutesLesFiches(2))
         File.Delete(fichier)
+
+        ' Par le menu, un fichier de travail en ".SZ3" reste intact à côté de l'export
+        If cas = 1 Then
+            Dim dossier As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(dossier)
+            NomFichierUtilise = Path.Combine(dossier, "REG.SZ3")
+            File.WriteAllText(NomFichierUtilise, "registre")
+            FichiersTests.RepondreAuxBoites(Sub() Exporter_SA(1))
+            Assert.Equal("registre", File.ReadAllText(NomFichierUtilise))
+            Assert.Single(Directory.GetFiles(dossier, "REG#2_*SA_Export_Naissance.txt"))
+            Directory.Delete(dossier, True)
+        End If
     End Sub
 
     ''' <summary>

@@ -193,14 +193,17 @@ Public Class OutilsTests
         Assert.False(Global.SaisieActe3.modDefinition.iniSaisieNMD)
         Assert.True(f.MenuOutilsNumerotation.Checked)
 
-        ' gardées à la sortie, relues au démarrage suivant
+        ' gardées à la sortie, relues au démarrage suivant, même avec un "&" dans un dossier
+        Global.SaisieActe3.modDefinition.sDirPhoto = "C:\Photos\Dupont & Fils"
         Global.SaisieActe3.modOutils.SauverFichierConfigurationXML()
+        Global.SaisieActe3.modDefinition.sDirPhoto = 
         Global.SaisieActe3.modDefinition.iniNumerotationAuto = False
         Global.SaisieActe3.modDefinition.iniSaisieNMD = True
         Global.SaisieActe3.modOutils.OuvrirFichierConfigurationXML()
         Assert.True(Global.SaisieActe3.modDefinition.iniNumerotationAuto)
         Assert.False(Global.SaisieActe3.modDefinition.iniSaisieNMD)
         Assert.False(f.MenuOutilsSaisieNMD.Checked)
+        Assert.Equal("C:\Photos\Dupont & Fils", Global.SaisieActe3.modDefinition.sDirPhoto)
     End Sub
 
 End Class

@@ -48,6 +48,14 @@ Public Class SaisieTests
         f.txtNNomMereLui.Text = "durand"
         f.txtNNoteGene.Text = "ligne 1" & vbCrLf & "ligne 2"
 
+        ' Sans type d'acte choisi, la fiche est refusée et rien n'est rangé
+        f.txtNTypeActe.SelectedIndex = -1
+        Dim refusee As Boolean
+        FichiersTests.RepondreAuxBoites(Sub() refusee = Not ValiderFicheNaissance(True))
+        Assert.True(refusee)
+        Assert.Equal(-1, TypeFicheEnCours)
+        Assert.False(File.Exists(NomFichier))
+        f.txtNTypeActe.SelectedIndex = 1
         Assert.True(ValiderFicheNaissance(True))
 
         Assert.Equal(1, TypeFicheEnCours)
