@@ -37,7 +37,7 @@ Module modCompression
                         Case "Re" : ' recensement
                     End Select
                 End If
-                toutes_les_fiches(i) = String.Join(CStr(vbTab), sfiche)
+                toutes_les_fiches(i) = String.Join(vbTab, sfiche)
                 fcomp.WriteLine(toutes_les_fiches(i))
             Next i
             fi.Refresh() ' le fichier vient d'être créé : son état lu par fi.Exists est périmé
@@ -99,7 +99,7 @@ Module modCompression
                         End If
                         sfiche(48) = False.ToString ' pas de saut de page
                         PrenomNomVide(sfiche)
-                        toutes_les_fiches(k) = String.Join(CStr(vbTab), sfiche)
+                        toutes_les_fiches(k) = String.Join(vbTab, sfiche)
                     Next k
                 Case 2 ' fichier V3.1.0.0 ou supérieure
                     nb_fiche = 0
@@ -173,7 +173,7 @@ suite1:
                         fiche(15) = ""
                     End If
             End Select
-            toutes_les_fiches(ir_fiche) = String.Join(CStr(vbTab), fiche)
+            toutes_les_fiches(ir_fiche) = String.Join(vbTab, fiche)
         Next ir_fiche
         Return 0
     End Function
@@ -311,7 +311,7 @@ suite1:
                     ' Field 5 of the header takes the actual file name, the last part of the path.
                     ' This is why field 5 is left out of the header's sum.
                     Fiche(5) = s_nom_fic(UBound(s_nom_fic))
-                    toutes_les_fiches(0) = String.Join(CStr(vbTab), Fiche)
+                    toutes_les_fiches(0) = String.Join(vbTab, Fiche)
                 End If
                 If Fiche(13).Length Then
                     ' Drops the "V " prefix that the writers put before the version in field 13.
@@ -345,7 +345,7 @@ suite1:
                     Fiche(j) = Fiche(j).Replace("  ", " ")
                     ' "§" is stored as "$" in every field.
                     Fiche(j) = Fiche(j).Replace("§"c, "$"c)
-                    toutes_les_fiches(nb_fiche) = String.Join(CStr(vbTab), Fiche)
+                    toutes_les_fiches(nb_fiche) = String.Join(vbTab, Fiche)
                 End If
             Next j
             ' The sum is checked only when the version recorded in the header, compared as text,
@@ -455,7 +455,7 @@ suite1:
                 End If
             Next j
             sfiche(43) = cumul
-            toutes_les_fiches(i) = String.Join(CStr(vbTab), sfiche)
+            toutes_les_fiches(i) = String.Join(vbTab, sfiche)
             Print(frec, toutes_les_fiches(i) & vbNewLine)
         Next i
         FileClose(frec)

@@ -327,7 +327,7 @@ Partial Module modExportImport
             For j = 0 To NbChampsNimegue
                 ' ficheNMDNimegue is module-level and reused, so every slot is emptied before each
                 ' record.
-                ficheNMDNimegue(j) = CStr("")
+                ficheNMDNimegue(j) = ""
             Next j
 
             'Sélectionner le type d'acte adapté
@@ -371,12 +371,12 @@ Partial Module modExportImport
             'Code spécifique à chaque type d'acte
             Select Case type
                 Case 1 'Naissance
-                    ficheNMDNimegue(0) = CStr("NIMEGUEV3")
+                    ficheNMDNimegue(0) = "NIMEGUEV3"
                     ficheNMDNimegue(1) = img(49)
                     ficheNMDNimegue(2) = NomCommune
-                    ficheNMDNimegue(3) = CStr("Naissance")
-                    ficheNMDNimegue(4) = CStr("Creuse")
-                    ficheNMDNimegue(5) = CStr("N")
+                    ficheNMDNimegue(3) = "Naissance"
+                    ficheNMDNimegue(4) = "Creuse"
+                    ficheNMDNimegue(5) = "N"
                     ' Slot 6 takes the end date and slot 7 the start date. This order holds for
                     ' every type below.
                     ficheNMDNimegue(6) = DateFin
@@ -388,83 +388,83 @@ Partial Module modExportImport
                     comptage = comptage + 1
                 ' Marriage contracts use the classic marriage header, including code "M".
                 Case 2, 8 'Mariage classique + contrat de mariage
-                    ficheNMDNimegue(0) = CStr("NIMEGUEV3")
+                    ficheNMDNimegue(0) = "NIMEGUEV3"
                     ficheNMDNimegue(1) = img(49)
                     ficheNMDNimegue(2) = NomCommune
-                    ficheNMDNimegue(3) = CStr("Mariage")
-                    ficheNMDNimegue(4) = CStr("Creuse")
-                    ficheNMDNimegue(5) = CStr("M")
+                    ficheNMDNimegue(3) = "Mariage"
+                    ficheNMDNimegue(4) = "Creuse"
+                    ficheNMDNimegue(5) = "M"
                     ficheNMDNimegue(6) = DateFin
                     ficheNMDNimegue(7) = DateDebut
                     ficheNMDNimegue(8) = img(43)
                     Exporter_Nimegue_Mariage(img)
                     comptage = comptage + 1
                 Case 3 'Deces
-                    ficheNMDNimegue(0) = CStr("NIMEGUEV3")
+                    ficheNMDNimegue(0) = "NIMEGUEV3"
                     ficheNMDNimegue(1) = img(49)
                     ficheNMDNimegue(2) = NomCommune
-                    ficheNMDNimegue(3) = CStr("Décès")
-                    ficheNMDNimegue(4) = CStr("Creuse")
-                    ficheNMDNimegue(5) = CStr("D")
+                    ficheNMDNimegue(3) = "Décès"
+                    ficheNMDNimegue(4) = "Creuse"
+                    ficheNMDNimegue(5) = "D"
                     ficheNMDNimegue(6) = DateFin
                     ficheNMDNimegue(7) = DateDebut
                     ficheNMDNimegue(8) = img(43)
                     Exporter_Nimegue_Deces(img)
                     comptage = comptage + 1
                 Case 4 'Recensement
-                    ficheNMDNimegue(0) = CStr("NIMEGUEV3")
+                    ficheNMDNimegue(0) = "NIMEGUEV3"
                     ficheNMDNimegue(1) = img(49)
                     ficheNMDNimegue(2) = NomCommune
-                    ficheNMDNimegue(3) = CStr("Recensement")
-                    ficheNMDNimegue(4) = CStr("Creuse")
-                    ficheNMDNimegue(5) = CStr("V")
+                    ficheNMDNimegue(3) = "Recensement"
+                    ficheNMDNimegue(4) = "Creuse"
+                    ficheNMDNimegue(5) = "V"
                     ficheNMDNimegue(6) = DateFin
                     ficheNMDNimegue(7) = DateDebut
                     ficheNMDNimegue(8) = img(43)
-                    ficheNMDNimegue(10) = CStr("RE")
-                    ficheNMDNimegue(11) = CStr("Recensements")
+                    ficheNMDNimegue(10) = "RE"
+                    ficheNMDNimegue(11) = "Recensements"
                     Exporter_Nimegue_Recensement(img)
                     comptage = comptage + 1
                 Case 5 'Controle d'acte
-                    ficheNMDNimegue(0) = CStr("NIMEGUEV3")
+                    ficheNMDNimegue(0) = "NIMEGUEV3"
                     ficheNMDNimegue(1) = img(49)
                     ficheNMDNimegue(2) = NomCommune
-                    ficheNMDNimegue(3) = CStr("Contrôle d'acte")
-                    ficheNMDNimegue(4) = CStr("Creuse")
-                    ficheNMDNimegue(5) = CStr("V")
+                    ficheNMDNimegue(3) = "Contrôle d'acte"
+                    ficheNMDNimegue(4) = "Creuse"
+                    ficheNMDNimegue(5) = "V"
                     ficheNMDNimegue(6) = DateFin
                     ficheNMDNimegue(7) = DateDebut
                     ficheNMDNimegue(8) = img(43)
-                    ficheNMDNimegue(10) = CStr("N30")
-                    ficheNMDNimegue(11) = CStr("Contrôles actes notariés")
+                    ficheNMDNimegue(10) = "N30"
+                    ficheNMDNimegue(11) = "Contrôles actes notariés"
                     Exporter_Nimegue_ControleActe(img)
                     comptage = comptage + 1
                 Case 6 'Acte notarié divers
-                    ficheNMDNimegue(0) = CStr("NIMEGUEV3")
+                    ficheNMDNimegue(0) = "NIMEGUEV3"
                     ficheNMDNimegue(1) = img(49)
                     ficheNMDNimegue(2) = NomCommune
-                    ficheNMDNimegue(3) = CStr("Acte notarié divers")
-                    ficheNMDNimegue(4) = CStr("Creuse")
-                    ficheNMDNimegue(5) = CStr("V")
+                    ficheNMDNimegue(3) = "Acte notarié divers"
+                    ficheNMDNimegue(4) = "Creuse"
+                    ficheNMDNimegue(5) = "V"
                     ficheNMDNimegue(6) = DateFin
                     ficheNMDNimegue(7) = DateDebut
                     ficheNMDNimegue(8) = img(43)
-                    ficheNMDNimegue(10) = CStr("N20")
-                    ficheNMDNimegue(11) = CStr("Actes notariés divers")
+                    ficheNMDNimegue(10) = "N20"
+                    ficheNMDNimegue(11) = "Actes notariés divers"
                     Exporter_Nimegue_ActeNotarieDivers(img)
                     comptage = comptage + 1
                 Case 7 'Acte notarié Partage
-                    ficheNMDNimegue(0) = CStr("NIMEGUEV3")
+                    ficheNMDNimegue(0) = "NIMEGUEV3"
                     ficheNMDNimegue(1) = img(49)
                     ficheNMDNimegue(2) = NomCommune
-                    ficheNMDNimegue(3) = CStr("Acte notarié de partage")
-                    ficheNMDNimegue(4) = CStr("Creuse")
-                    ficheNMDNimegue(5) = CStr("V")
+                    ficheNMDNimegue(3) = "Acte notarié de partage"
+                    ficheNMDNimegue(4) = "Creuse"
+                    ficheNMDNimegue(5) = "V"
                     ficheNMDNimegue(6) = DateFin
                     ficheNMDNimegue(7) = DateDebut
                     ficheNMDNimegue(8) = img(43)
-                    ficheNMDNimegue(10) = CStr("N10")
-                    ficheNMDNimegue(11) = CStr("Actes notariés de partage")
+                    ficheNMDNimegue(10) = "N10"
+                    ficheNMDNimegue(11) = "Actes notariés de partage"
                     Exporter_Nimegue_ActeNotariePartage(img)
                     comptage = comptage + 1
             End Select
