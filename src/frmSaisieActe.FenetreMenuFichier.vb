@@ -78,6 +78,7 @@ Partial Public Class frmSaisieActe
             ' Set before Close so that FormClosing skips its confirmation question.
             bPassageParFichierQuitter = True
             Me.Close()
+            Exit Sub
         End If
 
         ' ****************************************************************************************************************************************

@@ -151,8 +151,9 @@ Module modDoublons
                 Tableau_Chaine = Chaine1.Split(CType("|", Char))
             End If
             ' The id field is blanked in the distinct output only. Duplicates keep their full
-            ' line, prefixed by their line number.
-            Tableau_Chaine(noID) = ""
+            ' line, prefixed by their line number. A short line without an id field is written
+            ' as it is.
+            If UBound(Tableau_Chaine) >= noID Then Tableau_Chaine(noID) = ""
             Chaine1 = String.Join("|", Tableau_Chaine)
             NbDistinct += 1
             SW2.WriteLine(Chaine1)

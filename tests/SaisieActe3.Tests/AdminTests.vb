@@ -297,6 +297,10 @@ Public Class AdminTests
         res = Dedoublonner(d, {a, a}, 39, 28, 32)
         Assert.Equal("", res(0))
         Assert.Equal(2, CInt(Lire(GetType(Global.SaisieActe3.modDoublons), "NbDistinct")))
+
+        ' Une dernière ligne tronquée, signalée, reste distincte telle quelle sans arrêter le traitement
+        FichiersTests.RepondreAuxBoites(Sub() res = Dedoublonner(d, {a, "fin"}, 39, 28, 32))
+        Assert.EndsWith("fin" & vbLf, res(2))
     End Sub
 
     <Fact>
